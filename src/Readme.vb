@@ -1,0 +1,17 @@
+Imports System.Windows.Forms
+''' <summary>
+''' Callers fill the read-only txtReadme box.
+''' </summary>
+Public Class Readme
+
+    Public Sub New()
+        MyBase.New()
+
+        'This call is required by the Windows Form Designer.
+        InitializeComponent()
+
+        'Add any initialization after the InitializeComponent() call
+
+    End Sub
+
+End Class
