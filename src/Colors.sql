@@ -1,0 +1,3 @@
+CREATE TABLE Color (Form TEXT, Red INTEGER, Green INTEGER, Blue INTEGER, Ground TEXT);
+CREATE TABLE Quiz (Name TEXT, Score INTEGER, Quiz TEXT);
+CREATE TABLE File (File TEXT);

@@ -1,0 +1,15 @@
+CREATE TABLE Pokemon (No INTEGER, Pokemon TEXT, HP INTEGER, Att INTEGER, Def INTEGER, Spd INTEGER, [Sp A] INTEGER, [Sp D] INTEGER, Total INTEGER, Evolution TEXT, BreedingA TEXT, BreedingB TEXT, Exp TEXT, Location TEXT, Type1 TEXT, Type2 TEXT, Height TEXT, Weight TEXT, Ability TEXT, Species TEXT, Baby TEXT, Steps INTEGER, Item TEXT, Rareness INTEGER, BaseXP INTEGER, Blueshirt TEXT);
+CREATE TABLE PokemonEV (No INTEGER, HP INTEGER, Att INTEGER, Def INTEGER, Spd INTEGER, [Sp A] INTEGER, [Sp D] INTEGER);
+CREATE TABLE Moves (Move TEXT, Type TEXT, AP TEXT, Acc TEXT, PP INTEGER, Info TEXT, ContestType TEXT, Jam INTEGER, Appeal INTEGER, ContestInfo TEXT);
+CREATE TABLE PokeMoves (No INTEGER, Move TEXT, Level INTEGER, RGLevel INTEGER);
+CREATE TABLE TMs (No INTEGER, Move TEXT, Location TEXT);
+CREATE TABLE HMs (No INTEGER, Move TEXT, Location TEXT);
+CREATE TABLE Abilities (Ability TEXT, Description TEXT);
+CREATE TABLE Items (Item TEXT, Description TEXT, RSLoc TEXT, FLLoc TEXT);
+CREATE TABLE HoldItems (Item TEXT, Description TEXT, Location TEXT);
+CREATE TABLE Personality (Trait TEXT, Att REAL, Def REAL, Spd REAL, [Sp A] REAL, [Sp D] REAL, Likes TEXT, Dislikes TEXT);
+CREATE TABLE StrWeakChart (Type TEXT, Normal INTEGER, Fire INTEGER, Water INTEGER, Electric INTEGER, Grass INTEGER, Ice INTEGER, Fighting INTEGER, Poison INTEGER, Ground INTEGER, Flying INTEGER, Psychic INTEGER, Bug INTEGER, Rock INTEGER, Ghost INTEGER, Dragon INTEGER, Dark INTEGER, Steel INTEGER);
+CREATE TABLE ExperienceChart (Lvl INTEGER, [600000] INTEGER, [800000] INTEGER, [1000000] INTEGER, [1059860] INTEGER, [1250000] INTEGER, [1640000] INTEGER);
+CREATE TABLE Trainers (Location TEXT, Type TEXT, Name TEXT, Game TEXT, Pokemon TEXT);
+CREATE TABLE Misc ([Index] INTEGER, Value TEXT);
+INSERT INTO Misc VALUES (0, 'Darkness.mid'), (1, 'N'), (2, 'N'), (3, 'N'), (4, '');
