@@ -25,48 +25,7 @@ Module Main
         Try
             ' Show is modeless, so loading continues while the bar is visible.
             loadForm.Show()
-            ' A failing load skips all later tables and the main window, and Main ends after the
-            ' message box.
-            LoadTable(tblMyPokemon, AccessDatabase.thePath2, "MyPokemon", "Pokemon,Type,Named,Move1,Move2,Move3,Move4,Comments,Ability,Personality,HoldItem,Level,HP,Att,Def,Spd,Sp A,Sp D,EVHP,EVAtt,EVDef,EVSpd,EVSp A,EVSp D,HPType", _
-            "Order By Pokemon,Type,Named")
-            LoadTable(tblColors, AccessDatabase.thePath3, "Color", "Form,Red,Blue,Green,Ground", _
-            "Order By Form, Ground")
-            LoadTable(tblQuiz, AccessDatabase.thePath3, "Quiz", "Name,Score,Quiz", _
-            "")
-            LoadTable(tblFile, AccessDatabase.thePath3, "File", "File", _
-            "Order By File")
-            LoadTable(tblAbilities, AccessDatabase.thePath4, "Abilities", "Ability,Description", _
-            "")
-            LoadTable(tblExpChart, AccessDatabase.thePath4, "ExperienceChart", "Lvl,600000,800000,1000000,1059860,1250000,1640000", _
-            "")
-            LoadTable(tblHMs, AccessDatabase.thePath4, "HMs", "No,Move,Location", _
-            "")
-            LoadTable(tblHoldItems, AccessDatabase.thePath4, "HoldItems", "Item,Description,Location", _
-            "")
-            LoadTable(tblItems, AccessDatabase.thePath4, "Items", "Item,Description,RSLoc,FLLoc", _
-            "")
-            LoadTable(tblMisc, AccessDatabase.thePath4, "Misc", "Index,Value", _
-            "")
-            LoadTable(tblMoves, AccessDatabase.thePath4, "Moves", "Move,Type,AP,Acc,PP,Info,ContestType,Jam,Appeal,ContestInfo", _
-            "")
-            LoadTable(tblPersonality, AccessDatabase.thePath4, "Personality", "Trait,Att,Def,Spd,Sp A,Sp D,Likes,Dislikes", _
-            "")
-            LoadTable(tblPokemon, AccessDatabase.thePath4, "Pokemon", "No,Pokemon,HP,Att,Def,Spd,Sp A,Sp D,Total,Evolution,BreedingA,BreedingB,Exp,Location,Type1,Type2,Height,Weight,Ability,Species,Baby,Steps,Item,Rareness,BaseXP,Blueshirt", _
-            "Order By Pokemon")
-            LoadTable(tblPokemonEV, AccessDatabase.thePath4, "PokemonEV", "No,HP,Att,Def,Spd,Sp A,Sp D", _
-            "")
-            LoadTable(tblPokeMoves, AccessDatabase.thePath4, "PokeMoves", "No,Move,Level,RGLevel", _
-            "")
-            LoadTable(tblStrWeakChart, AccessDatabase.thePath4, "StrWeakChart", "Type,Normal,Fire,Water,Electric,Grass,Ice,Fighting,Poison,Ground,Flying,Psychic,Bug,Rock,Ghost,Dragon,Dark,Steel", _
-            "")
-            LoadTable(tblTMs, AccessDatabase.thePath4, "TMs", "No,Move,Location", _
-            "")
-            LoadTable(tblTrainers, AccessDatabase.thePath4, "Trainers", "Location,Type,Name,Game,Pokemon", _
-            "")
-            LoadTable(tblBerryInfo, AccessDatabase.thePath5, "BerryInfo", "No,Berry,Sprout,Grow,Bloom,Complete,Amount", _
-            "")
-            LoadTable(tblBerryRoutes, AccessDatabase.thePath5, "BerryRoutes", "Route,Amount", _
-            "")
+            LoadTables()
             ' Hide before ShowDialog so the startup window does not stay up behind the modal main
             ' window.
             loadForm.Hide()
@@ -74,6 +33,54 @@ Module Main
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' Loads every table the windows read.
+    ''' </summary>
+    Friend Sub LoadTables()
+        ' A failing load skips all later tables and the main window, and Main ends after the
+        ' message box.
+        LoadTable(tblMyPokemon, AccessDatabase.thePath2, "MyPokemon", "Pokemon,Type,Named,Move1,Move2,Move3,Move4,Comments,Ability,Personality,HoldItem,Level,HP,Att,Def,Spd,Sp A,Sp D,EVHP,EVAtt,EVDef,EVSpd,EVSp A,EVSp D,HPType", _
+        "Order By Pokemon,Type,Named")
+        LoadTable(tblColors, AccessDatabase.thePath3, "Color", "Form,Red,Blue,Green,Ground", _
+        "Order By Form, Ground")
+        LoadTable(tblQuiz, AccessDatabase.thePath3, "Quiz", "Name,Score,Quiz", _
+        "")
+        LoadTable(tblFile, AccessDatabase.thePath3, "File", "File", _
+        "Order By File")
+        LoadTable(tblAbilities, AccessDatabase.thePath4, "Abilities", "Ability,Description", _
+        "")
+        LoadTable(tblExpChart, AccessDatabase.thePath4, "ExperienceChart", "Lvl,600000,800000,1000000,1059860,1250000,1640000", _
+        "")
+        LoadTable(tblHMs, AccessDatabase.thePath4, "HMs", "No,Move,Location", _
+        "")
+        LoadTable(tblHoldItems, AccessDatabase.thePath4, "HoldItems", "Item,Description,Location", _
+        "")
+        LoadTable(tblItems, AccessDatabase.thePath4, "Items", "Item,Description,RSLoc,FLLoc", _
+        "")
+        LoadTable(tblMisc, AccessDatabase.thePath4, "Misc", "Index,Value", _
+        "")
+        LoadTable(tblMoves, AccessDatabase.thePath4, "Moves", "Move,Type,AP,Acc,PP,Info,ContestType,Jam,Appeal,ContestInfo", _
+        "")
+        LoadTable(tblPersonality, AccessDatabase.thePath4, "Personality", "Trait,Att,Def,Spd,Sp A,Sp D,Likes,Dislikes", _
+        "")
+        LoadTable(tblPokemon, AccessDatabase.thePath4, "Pokemon", "No,Pokemon,HP,Att,Def,Spd,Sp A,Sp D,Total,Evolution,BreedingA,BreedingB,Exp,Location,Type1,Type2,Height,Weight,Ability,Species,Baby,Steps,Item,Rareness,BaseXP,Blueshirt", _
+        "Order By Pokemon")
+        LoadTable(tblPokemonEV, AccessDatabase.thePath4, "PokemonEV", "No,HP,Att,Def,Spd,Sp A,Sp D", _
+        "")
+        LoadTable(tblPokeMoves, AccessDatabase.thePath4, "PokeMoves", "No,Move,Level,RGLevel", _
+        "")
+        LoadTable(tblStrWeakChart, AccessDatabase.thePath4, "StrWeakChart", "Type,Normal,Fire,Water,Electric,Grass,Ice,Fighting,Poison,Ground,Flying,Psychic,Bug,Rock,Ghost,Dragon,Dark,Steel", _
+        "")
+        LoadTable(tblTMs, AccessDatabase.thePath4, "TMs", "No,Move,Location", _
+        "")
+        LoadTable(tblTrainers, AccessDatabase.thePath4, "Trainers", "Location,Type,Name,Game,Pokemon", _
+        "")
+        LoadTable(tblBerryInfo, AccessDatabase.thePath5, "BerryInfo", "No,Berry,Sprout,Grow,Bloom,Complete,Amount", _
+        "")
+        LoadTable(tblBerryRoutes, AccessDatabase.thePath5, "BerryRoutes", "Route,Amount", _
+        "")
     End Sub
 
     ''' <summary>
