@@ -14,7 +14,6 @@ Public Class MainWindowTests
         UI.Run(Sub()
                    Dim change = UI.Open(Of Change)()
                    Assert.Equal(2, tblColors.Select("Form = 'Change Music'").Length)
-                   mainForm.CurrentTopForm = change
                    Assert.True(mainForm.miButtons.Enabled)
                    Assert.True(mainForm.miLists.Enabled)
                    Assert.False(mainForm.miListView.Enabled)
@@ -36,7 +35,6 @@ Public Class MainWindowTests
     Public Sub DisableColorsIsStoredAndLaterWindowsKeepTheirControlColours()
         UI.Run(Sub()
                    Dim change = UI.Open(Of Change)()
-                   mainForm.CurrentTopForm = change
                    PickColor(mainForm.miButtonsBC, Color.FromArgb(1, 2, 3))
                    mainForm.miButtonsSave.PerformClick()
                    change.Close()
@@ -46,7 +44,6 @@ Public Class MainWindowTests
                        Assert.Equal("Y", tblMisc.Rows(3)("Value"))
                        Dim again = UI.Open(Of Change)()
                        Assert.NotEqual(Color.FromArgb(1, 2, 3).ToArgb(), again.cmdPlay.BackColor.ToArgb())
-                       mainForm.CurrentTopForm = again
                        Assert.False(mainForm.miButtons.Enabled)
                        again.Close()
                    Finally
@@ -183,6 +180,35 @@ Public Class MainWindowTests
                    Dim bored = UI.Open(Of Bored)()
                    Assert.Equal("www.metalknights.com", ClickLink(bored.llMetalKnights))
                    bored.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TextBoxAndListViewColoursAreSavedUnderTheirOwnKind()
+        UI.Run(Sub()
+                   Dim chart = UI.Open(Of ExpChart)()
+                   Assert.True(mainForm.miEText.Enabled)
+                   Assert.True(mainForm.miDText.Enabled)
+                   PickColor(mainForm.miETextFC, Color.FromArgb(0, 0, 255))
+                   mainForm.miETextSave.PerformClick()
+                   PickColor(mainForm.miDTextBC, Color.FromArgb(0, 255, 0))
+                   mainForm.miDTextSave.PerformClick()
+                   chart.Close()
+                   Dim scores = UI.Open(Of Scores)()
+                   Assert.True(mainForm.miListView.Enabled)
+                   PickColor(mainForm.miLVBackColor, Color.FromArgb(9, 9, 9))
+                   mainForm.miLVSaveColors.PerformClick()
+                   scores.Close()
+
+                   chart = UI.Open(Of ExpChart)()
+                   Assert.Equal(Color.FromArgb(0, 0, 255).ToArgb(), chart.txtChooseName.ForeColor.ToArgb())
+                   Assert.NotEqual(Color.FromArgb(0, 255, 0).ToArgb(), chart.txtChooseName.BackColor.ToArgb())
+                   Assert.Equal(Color.FromArgb(0, 255, 0).ToArgb(), chart.txtLvl100.BackColor.ToArgb())
+                   Assert.NotEqual(Color.FromArgb(0, 0, 255).ToArgb(), chart.txtLvl100.ForeColor.ToArgb())
+                   chart.Close()
+                   scores = UI.Open(Of Scores)()
+                   Assert.Equal(Color.FromArgb(9, 9, 9).ToArgb(), scores.lvScores.BackColor.ToArgb())
+                   scores.Close()
                End Sub)
     End Sub
 End Class
