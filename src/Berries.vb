@@ -148,6 +148,10 @@ Public Class Berries
         ' are read by index elsewhere.
         Me.LoadListViewData(lvBerry, tblData, "Route,No,Berry,WhenToWater,TimeLeft,Pick", 0, tblData.Rows.Count - 1)
 
+        ' Clearing the list does not raise SelectedIndexChanged under Mono, so the buttons are set
+        ' here for the now empty selection.
+        lvBerry_SelectedIndexChanged(lvBerry, EventArgs.Empty)
+
         ' Every handler that reloads the list stops the timer first; this restarts it once the
         ' list is filled.
         tmrBerry.Start()
@@ -283,8 +287,8 @@ Public Class Berries
         Dim RetVal As String
 
         For i As Integer = 0 To lvBerry.Items.Count - 1
-            'If the water on is now, then we have to go down until done
-            If lvBerry.Items(i).SubItems(3).Text = "Now" Then
+            'If the water on is now (or the last stage is watered), then we have to go down until done
+            If lvBerry.Items(i).SubItems(3).Text = "Now" Or (lvBerry.Items(i).SubItems(3).Text = "Finished" And Not lvBerry.Items(i).SubItems(4).Text = "---") Then
                 'This item will continue to grow smaller
                 RetVal = Sub1Sec(lvBerry.Items(i).SubItems(4).Text)
                 'if we get nothing back then this time is up so stop to avoid errors
