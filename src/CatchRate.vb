@@ -232,11 +232,11 @@ Partial Public Class CatchRate
 
                     Case "Asleep"
 
-                        f = 3.0
+                        f = 2.0
 
                     Case "Frozen"
 
-                        f = 3.0
+                        f = 2.0
 
                     Case "Paralyzed"
 
@@ -266,11 +266,12 @@ Partial Public Class CatchRate
 
                 Else
 
-                    ' A HPMod of 0 makes FStar infinite, so the result shows 0%. Example: HPMod 15
-                    ' gives ShakeProb about 32274, about 49%.
+                    ' A HPMod of 0 makes FStar infinite, so the result shows 0%. The ball must pass
+                    ' four shake checks. Example: HPMod 15 gives ShakeProb about 32274, about 49% a
+                    ' shake, so about 6%.
                     Dim FStar As Double = 16711680 / HPMod
                     Dim ShakeProb As Integer = 1048560 / Math.Sqrt(Math.Sqrt(FStar))
-                    Label2.Text = "~" & Convert.ToInt32(ShakeProb / 65536 * 100) & "% Chance of Catching"
+                    Label2.Text = "~" & Convert.ToInt32((ShakeProb / 65536) ^ 4 * 100) & "% Chance of Catching"
 
                 End If
 

@@ -46,14 +46,15 @@ Partial Public Class Experience
         Else : Battle = 1
         End If
 
-        ' Base XP times level times both 1.5 bonuses, over 7, then rounded. Example: base 64 at
-        ' level 10 against a trainer gives 64*10*1.5/7 = 137.1, so 137. The list index is used as
-        ' the tblPokemon row, so the list order must match the table.
-        intExp = CInt((tblPokemon.Rows(lstPokemon.SelectedIndex).Item("BaseXP") * txtLevel.Text * Battle * Trader) / 7)
+        ' Base XP times level over 7, then each 1.5 bonus, rounding down after every step as the
+        ' game does. Example: base 64 at level 10 against a trainer gives 64*10/7 = 91.4, so 91,
+        ' then 136.5, so 136. The list index is used as the tblPokemon row, so the list order
+        ' must match the table.
+        intExp = Int(Int(Int(tblPokemon.Rows(lstPokemon.SelectedIndex).Item("BaseXP") * txtLevel.Text / 7) * Battle) * Trader)
 
         If cbegg.Checked = True Then
-            ' The lucky egg bonus is applied after rounding: 137 becomes 205.5, stored as 206.
-            intExp = intExp * 1.5
+            ' The lucky egg bonus is applied last: 136 becomes 204.
+            intExp = Int(intExp * 1.5)
         End If
 
         lblCalc.Text = "You will get " & intExp & " experience points!"

@@ -57,17 +57,16 @@ Public Class IV
             SetEVs(evhp, evatt, evdef, evspeed, evspa, evspd)
 
             ' Inverts the HP formula stat = floor((2*base + IV + floor(EV/4)) * level/100) + level
-            ' + 10 to get the lowest IV. Assigning to Integer rounds the Double result, and the
-            ' value is not clamped, so it can be negative. Example: level 50, base 45, HP 120, no
-            ' EVs gives (120-50-10)*100/50 - 90 = 30.
-            minHP = ((CDbl(txtHP.Text) - CDbl(txtLevel.Text) - 10) * 100 / CDbl(txtLevel.Text)) - ((2 * tblPokemon.Rows(lstPokemon.SelectedIndex).Item("HP"))) - Math.Floor(evhp / 4)
+            ' + 10 to get the lowest IV, rounding up and stopping at 0. Example: level 50, base
+            ' 45, HP 120, no EVs gives (120-50-10)*100/50 - 90 = 30.
+            minHP = Math.Max(0, Math.Ceiling((CDbl(txtHP.Text) - CDbl(txtLevel.Text) - 10) * 100 / CDbl(txtLevel.Text)) - ((2 * tblPokemon.Rows(lstPokemon.SelectedIndex).Item("HP"))) - Math.Floor(evhp / 4))
             ' Other stats carry the nature multiplier from the personality row, so the stat is
             ' divided by it and rounded up before the +5 and the level scaling are undone.
-            minAtt = ((Math.Ceiling(CDbl(txtAttack.Text / tblPersonality.Rows(lstPersonality.SelectedIndex).Item("Att"))) - 5) * 100 / CDbl(txtLevel.Text)) - (2 * tblPokemon.Rows(lstPokemon.SelectedIndex).Item("Att")) - Math.Floor(evatt / 4)
-            minDef = ((Math.Ceiling(CDbl(txtDefense.Text / tblPersonality.Rows(lstPersonality.SelectedIndex).Item("Def"))) - 5) * 100 / CDbl(txtLevel.Text)) - (2 * tblPokemon.Rows(lstPokemon.SelectedIndex).Item("Def")) - Math.Floor(evdef / 4)
-            minSpeed = ((Math.Ceiling(CDbl(txtSpeed.Text / tblPersonality.Rows(lstPersonality.SelectedIndex).Item("Spd"))) - 5) * 100 / CDbl(txtLevel.Text)) - (2 * tblPokemon.Rows(lstPokemon.SelectedIndex).Item("Spd")) - Math.Floor(evspeed / 4)
-            minSpA = ((Math.Ceiling(CDbl(txtSpecialA.Text / tblPersonality.Rows(lstPersonality.SelectedIndex).Item("Sp A"))) - 5) * 100 / CDbl(txtLevel.Text)) - (2 * tblPokemon.Rows(lstPokemon.SelectedIndex).Item("Sp A")) - Math.Floor(evspa / 4)
-            minSpD = ((Math.Ceiling(CDbl(txtSpecialD.Text / tblPersonality.Rows(lstPersonality.SelectedIndex).Item("Sp D"))) - 5) * 100 / CDbl(txtLevel.Text)) - (2 * tblPokemon.Rows(lstPokemon.SelectedIndex).Item("Sp D")) - Math.Floor(evspd / 4)
+            minAtt = Math.Max(0, Math.Ceiling((Math.Ceiling(CDbl(txtAttack.Text / tblPersonality.Rows(lstPersonality.SelectedIndex).Item("Att"))) - 5) * 100 / CDbl(txtLevel.Text)) - (2 * tblPokemon.Rows(lstPokemon.SelectedIndex).Item("Att")) - Math.Floor(evatt / 4))
+            minDef = Math.Max(0, Math.Ceiling((Math.Ceiling(CDbl(txtDefense.Text / tblPersonality.Rows(lstPersonality.SelectedIndex).Item("Def"))) - 5) * 100 / CDbl(txtLevel.Text)) - (2 * tblPokemon.Rows(lstPokemon.SelectedIndex).Item("Def")) - Math.Floor(evdef / 4))
+            minSpeed = Math.Max(0, Math.Ceiling((Math.Ceiling(CDbl(txtSpeed.Text / tblPersonality.Rows(lstPersonality.SelectedIndex).Item("Spd"))) - 5) * 100 / CDbl(txtLevel.Text)) - (2 * tblPokemon.Rows(lstPokemon.SelectedIndex).Item("Spd")) - Math.Floor(evspeed / 4))
+            minSpA = Math.Max(0, Math.Ceiling((Math.Ceiling(CDbl(txtSpecialA.Text / tblPersonality.Rows(lstPersonality.SelectedIndex).Item("Sp A"))) - 5) * 100 / CDbl(txtLevel.Text)) - (2 * tblPokemon.Rows(lstPokemon.SelectedIndex).Item("Sp A")) - Math.Floor(evspa / 4))
+            minSpD = Math.Max(0, Math.Ceiling((Math.Ceiling(CDbl(txtSpecialD.Text / tblPersonality.Rows(lstPersonality.SelectedIndex).Item("Sp D"))) - 5) * 100 / CDbl(txtLevel.Text)) - (2 * tblPokemon.Rows(lstPokemon.SelectedIndex).Item("Sp D")) - Math.Floor(evspd / 4))
 
             maxHP = GetMaxHP("HP", txtHP.Text, evhp)
             maxAtt = GetMaxIV("Att", txtAttack.Text, evatt, tblPersonality.Rows(lstPersonality.SelectedIndex).Item("Att"))
@@ -164,7 +163,7 @@ Public Class IV
             ' Scans from 31 down, so the first match is the highest IV that reproduces the stat
             ' exactly. -1 means no IV from 0 to 31 gives the stat. In the level 50 HP example, 31
             ' and 30 both give 120, so the range is 30 ~ 31.
-            If CInt(Math.Floor(CDbl(((((2 * tblPokemon.Rows(lstPokemon.SelectedIndex).Item(col)) + i + Math.Floor(ev / 4)) * txtLevel.Text / 100) + 5) * per))) = CDbl(text) Then
+            If CInt(Math.Floor(CDbl((Math.Floor(((2 * tblPokemon.Rows(lstPokemon.SelectedIndex).Item(col)) + i + Math.Floor(ev / 4)) * txtLevel.Text / 100) + 5) * per))) = CDbl(text) Then
                 Return i
             End If
         Next

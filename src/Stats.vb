@@ -129,28 +129,27 @@ Public Class Stats
             EVSpecialA = GetEVValue(txtEVSpA.Text)
             EVSpecialD = GetEVValue(txtEVSpD.Text)
 
-            ' HP adds the level and 10 instead of 5 and takes no nature multiplier. The "/"
-            ' division is floating-point, and storing it in an Integer rounds to nearest with ties
-            ' to even. For example, base 45, IV 31, EV 0 and level 50 give (90 + 31 + 0) * 50 /
-            ' 100 = 60.5, then 60.5 + 10 + 50 = 120.5, stored as 120.
-            Dim iHP As Integer = (((tblPokemon.Rows(lstPokemon.SelectedIndex).Item("HP") * 2 + txtHP.Text + Floor(EVHP / 4)) * txtLevel.Text) / 100) + 10 + txtLevel.Text
-            ' The other five stats use ((base * 2 + IV + EV \ 4) * level / 100 + 5) times the
-            ' nature multiplier, floored once at the end. For example, base 100, IV 31, EV 252,
-            ' level 50 and a multiplier of 1.1 give (200 + 31 + 63) * 50 / 100 = 147, then 152 *
-            ' 1.1 = 167.2, shown as 167.
-            Dim iAtt As Integer = Floor(((((tblPokemon.Rows(lstPokemon.SelectedIndex).Item("Att") * 2 + txtAttack.Text + _
+            ' HP adds the level and 10 instead of 5 and takes no nature multiplier. The level
+            ' part is floored as in the game. For example, base 45, IV 31, EV 0 and level 50 give
+            ' (90 + 31 + 0) * 50 / 100 = 60.5, floored to 60, then 60 + 10 + 50 = 120.
+            Dim iHP As Integer = Floor((((tblPokemon.Rows(lstPokemon.SelectedIndex).Item("HP") * 2 + txtHP.Text + Floor(EVHP / 4)) * txtLevel.Text) / 100)) + 10 + txtLevel.Text
+            ' The other five stats use (floor((base * 2 + IV + EV \ 4) * level / 100) + 5) times
+            ' the nature multiplier, floored again at the end. For example, base 100, IV 31, EV
+            ' 252, level 50 and a multiplier of 1.1 give (200 + 31 + 63) * 50 / 100 = 147, then
+            ' 152 * 1.1 = 167.2, shown as 167.
+            Dim iAtt As Integer = Floor((Floor(((tblPokemon.Rows(lstPokemon.SelectedIndex).Item("Att") * 2 + txtAttack.Text + _
             Floor(EVAtt / 4)) * txtLevel.Text) / 100) + 5) * (tblPersonality.Rows(lstPersonality.SelectedIndex).Item("Att")))
 
-            Dim iDef As Integer = Floor(((((tblPokemon.Rows(lstPokemon.SelectedIndex).Item("Def") * 2 + txtDefense.Text + _
+            Dim iDef As Integer = Floor((Floor(((tblPokemon.Rows(lstPokemon.SelectedIndex).Item("Def") * 2 + txtDefense.Text + _
            Floor(EVDef / 4)) * txtLevel.Text) / 100) + 5) * (tblPersonality.Rows(lstPersonality.SelectedIndex).Item("Def")))
 
-            Dim iSpd As Integer = Floor(((((tblPokemon.Rows(lstPokemon.SelectedIndex).Item("Spd") * 2 + txtSpeed.Text + _
+            Dim iSpd As Integer = Floor((Floor(((tblPokemon.Rows(lstPokemon.SelectedIndex).Item("Spd") * 2 + txtSpeed.Text + _
           Floor(EVSpeed / 4)) * txtLevel.Text) / 100) + 5) * (tblPersonality.Rows(lstPersonality.SelectedIndex).Item("Spd")))
 
-            Dim iSpA As Integer = Floor(((((tblPokemon.Rows(lstPokemon.SelectedIndex).Item("Sp A") * 2 + txtSpecialA.Text + _
+            Dim iSpA As Integer = Floor((Floor(((tblPokemon.Rows(lstPokemon.SelectedIndex).Item("Sp A") * 2 + txtSpecialA.Text + _
             Floor(EVSpecialA / 4)) * txtLevel.Text) / 100) + 5) * (tblPersonality.Rows(lstPersonality.SelectedIndex).Item("Sp A")))
 
-            Dim iSpDef As Integer = Floor(((((tblPokemon.Rows(lstPokemon.SelectedIndex).Item("Sp D") * 2 + txtSpecialD.Text + _
+            Dim iSpDef As Integer = Floor((Floor(((tblPokemon.Rows(lstPokemon.SelectedIndex).Item("Sp D") * 2 + txtSpecialD.Text + _
            Floor(EVSpecialD / 4)) * txtLevel.Text) / 100) + 5) * (tblPersonality.Rows(lstPersonality.SelectedIndex).Item("Sp D")))
 
             Dim iTotal As Integer = iHP + iAtt + iDef + iSpd + iSpA + iSpDef
