@@ -117,20 +117,12 @@ Public Class MainWindowTests
                    Assert.Equal("/music/Rock'n.mid", mainForm.music.URL)
                    change.cmdDelete.PerformClick()
                    Assert.Equal(0, tblFile.Rows.Count)
+                   Assert.Equal({"No file selected!"}, UI.Answer(AddressOf change.cmdPlay.PerformClick))
+                   Assert.Equal("", mainForm.music.URL)
 
                    change.rbMain.Checked = True
                    change.cmdPlay.PerformClick()
                    mainForm.miOff.PerformClick()
-                   change.Close()
-               End Sub)
-    End Sub
-
-    <Fact>
-    Public Sub PlayingOwnMusicWithNoFileChosenSaysSo()
-        UI.Run(Sub()
-                   Dim change = UI.Open(Of Change)()
-                   change.rbOther.Checked = True
-                   Assert.Equal({"No file selected!"}, UI.Answer(AddressOf change.cmdPlay.PerformClick))
                    change.Close()
                End Sub)
     End Sub
