@@ -499,7 +499,7 @@ Partial Class AllInfo
         Me.lblCount.Name = "lblCount"
         Me.lblCount.Size = New System.Drawing.Size(144, 23)
         Me.lblCount.TabIndex = 103
-        Me.lblCount.Text = "389 Rows Selected"
+        Me.lblCount.Text = "386 Rows Selected"
         Me.lblCount.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'lvInfo

@@ -285,6 +285,7 @@ Public Class MovesDamageSearchQuizTests
         UI.Run(Sub()
             Dim f = OpenMenu(Of AllInfo)(mainForm.miAllInfo)
             Assert.Equal(386, f.lvInfo.Items.Count)
+            Assert.Equal("386 Rows Selected", f.lblCount.Text)
             f.cboType1.SelectedItem = "Fire"
             f.cboType2.SelectedItem = "Flying"
             Refresh(f)
