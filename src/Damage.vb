@@ -98,7 +98,7 @@ Public Class Damage
             D = CInt((Math.Min((2 * dgLevel / 5 + 2) * (Att * AttNum) * AP / (Def * DefNum) / 50, 997) + 2) * STAB * dgEFF * 1 * dgItem * Weather * PursuitAttack * Dig * Fly * Minimize * Critical * Ability * Burn * Light * Reflect * Mud * Water * SelfDestructExplosion)
 
             'Opponent Hit Points
-            HPtotal = CInt((tblPokemon.Rows(lstOpponent.SelectedIndex)("HP") * 2 + txtHP.Text + Math.Floor(GetEVValue(txtEVHP.Text) / 4)) * txtLevel2.Text / 100 + 10 + txtLevel2.Text)
+            HPtotal = Math.Floor((tblPokemon.Rows(lstOpponent.SelectedIndex)("HP") * 2 + txtHP.Text + Math.Floor(GetEVValue(txtEVHP.Text) / 4)) * txtLevel2.Text / 100) + 10 + txtLevel2.Text
 
             Dim tbl As New DataTable()
             Dim tblRow As DataRow
@@ -503,7 +503,7 @@ Public Class Damage
 
 
             'Actual formula, with mod to muliply by personality, and floor is used to truncate
-            Def = CInt(Math.Floor(CDbl(((tblPokemon.Rows(lstOpponent.SelectedIndex)("Def") * 2 + txtDefense.Text + Math.Floor(EVDef / 4)) * txtLevel2.Text / 100 + 5) * DefMod)))
+            Def = CInt(Math.Floor(CDbl((Math.Floor((tblPokemon.Rows(lstOpponent.SelectedIndex)("Def") * 2 + txtDefense.Text + Math.Floor(EVDef / 4)) * txtLevel2.Text / 100) + 5) * DefMod)))
             If cbAbilityOpp.Checked Then
                 If CheckAbility("Marvel Scale", lstOpponent.SelectedIndex) Then
                     Def = CInt(Def * 1.5) 'Marvel Scale increases defense by 50% while under status penalty
@@ -520,7 +520,7 @@ Public Class Damage
                 DefMod = 0.9
             End If
 
-            Def = CInt(Math.Floor(CDbl(((tblPokemon.Rows(lstOpponent.SelectedIndex)("Sp D") * 2 + txtSpecialD.Text + Math.Floor(EVDef / 4)) * txtLevel2.Text / 100 + 5) * DefMod)))
+            Def = CInt(Math.Floor(CDbl((Math.Floor((tblPokemon.Rows(lstOpponent.SelectedIndex)("Sp D") * 2 + txtSpecialD.Text + Math.Floor(EVDef / 4)) * txtLevel2.Text / 100) + 5) * DefMod)))
         End If
 
         Return Def
@@ -544,7 +544,7 @@ Public Class Damage
             End If
 
             'Actual formula, with mod to muliply by personality, and floor is used to truncate
-            Att = CInt(Math.Floor(CDbl(((tblPokemon.Rows(lstPokemon.SelectedIndex)("Att") * 2 + txtAttack.Text + Math.Floor(EVAtt / 4)) * txtLevel.Text / 100 + 5) * Mod1)))
+            Att = CInt(Math.Floor(CDbl((Math.Floor((tblPokemon.Rows(lstPokemon.SelectedIndex)("Att") * 2 + txtAttack.Text + Math.Floor(EVAtt / 4)) * txtLevel.Text / 100) + 5) * Mod1)))
             'Check ability (Huge Power)
             If CheckAbility("Huge Power", lstPokemon.SelectedIndex) Then
                 If isPhysical(MoveT) Then
@@ -574,7 +574,7 @@ Public Class Damage
                 Mod1 = 0.9
             End If
 
-            Att = CInt(Math.Floor(CDbl(((tblPokemon.Rows(lstPokemon.SelectedIndex)("Sp A") * 2 + txtSpecialA.Text + Math.Floor(EVAtt / 4)) * txtLevel.Text / 100 + 5) * Mod1)))
+            Att = CInt(Math.Floor(CDbl((Math.Floor((tblPokemon.Rows(lstPokemon.SelectedIndex)("Sp A") * 2 + txtSpecialA.Text + Math.Floor(EVAtt / 4)) * txtLevel.Text / 100) + 5) * Mod1)))
 
             'Check hold item (LIGHTBALL)
             Select Case cboHold.SelectedItem

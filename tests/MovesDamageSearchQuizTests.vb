@@ -116,21 +116,21 @@ Public Class MovesDamageSearchQuizTests
     Public Sub DamageFollowsTypeEffectivenessAndSTAB()
         UI.Run(Sub()
             Dim f = OpenMenu(Of Damage)(mainForm.miDamage)
-            ' Lv 50 Machamp (Att 165) Cross Chop on Snorlax (Def 85, HP 236):
+            ' Lv 50 Machamp (Att 165) Cross Chop on Snorlax (Def 85, HP 235):
             ' (22*165*100/85/50 + 2) * 1.5 * 2 = 262.2.
             Pick(f, "Machamp", "Cross Chop", "Snorlax")
-            Assert.Equal({236, 223, 262}, Calc(f))
+            Assert.Equal({235, 223, 262}, Calc(f))
             ' No effect: Fighting on Ghost.
             Assert.Equal(0, MaxOf(f, "Machamp", "Cross Chop", "Gengar"))
-            ' Not very effective: Charizard (Sp A 142) Flamethrower on Psyduck (Sp D 70):
-            ' (22*142*95/70/50 + 2) * 1.5 * 0.5 = 65.1.
+            ' Not very effective: Charizard (Sp A 141) Flamethrower on Psyduck (Sp D 70):
+            ' (22*141*95/70/50 + 2) * 1.5 * 0.5 = 64.7.
             Assert.Equal(65, MaxOf(f, "Charizard", "Flamethrower", "Psyduck"))
             ' STAB comes from the Hidden Power type chosen: Fire for Charizard, Psychic not.
             Pick(f, "Charizard", "Hidden Power", "Pikachu")
             f.cboHP.SelectedItem = "Fire"
             Assert.Equal(112, Calc(f)(2))
             f.cboHP.SelectedItem = "Psychic"
-            Assert.Equal(75, Calc(f)(2))
+            Assert.Equal(74, Calc(f)(2))
             f.Close()
         End Sub)
     End Sub
@@ -141,7 +141,7 @@ Public Class MovesDamageSearchQuizTests
             Dim f = OpenMenu(Of Damage)(mainForm.miDamage)
             Assert.Equal(500, MaxOf(f, "Groudon", "Earthquake", "Pikachu"))
             Assert.Equal(0, MaxOf(f, "Groudon", "Earthquake", "Gengar"))
-            ' Thick Fat halves Fire: (22*142*95/130/50 + 2) * 1.5 * 0.5 = 35.7.
+            ' Thick Fat halves Fire: (22*141*95/130/50 + 2) * 1.5 * 0.5 = 35.5.
             Assert.Equal(36, MaxOf(f, "Charizard", "Flamethrower", "Snorlax"))
             Assert.Equal(148, MaxOf(f, "Exploud", "Hyper Voice", "Pikachu"))
             Assert.Equal(0, MaxOf(f, "Exploud", "Hyper Voice", "Mr. Mime"))
@@ -157,8 +157,8 @@ Public Class MovesDamageSearchQuizTests
             Assert.Equal({"You have not filled out all required information!"}, UI.Answer(AddressOf f.cmdCalculate.PerformClick))
 
             ' Ability Active: Blaze on Fire moves; the defender's Marvel Scale raises Defense.
-            Assert.Equal(151, MaxOf(f, "Charizard", "Flamethrower", "Pikachu"))
-            Assert.Equal(227, WithBox(f, f.cbAbility))
+            Assert.Equal(150, MaxOf(f, "Charizard", "Flamethrower", "Pikachu"))
+            Assert.Equal(226, WithBox(f, f.cbAbility))
             Dim plain = MaxOf(f, "Machamp", "Cross Chop", "Milotic")
             Assert.True(WithBox(f, f.cbAbilityOpp) < plain)
             ' Shell Armor blocks critical hits; Water Veil blocks burns.
@@ -200,11 +200,11 @@ Public Class MovesDamageSearchQuizTests
     Public Sub DamageWeatherCriticalHitStagesAndConditionBoxes()
         UI.Run(Sub()
             Dim f = OpenMenu(Of Damage)(mainForm.miDamage)
-            ' Fire 151 (1.5x in sun, 0.5x in rain), Water 124 the other way; Solarbeam halved in rain.
-            Assert.Equal(151, WithWeather(f, f.rbNone, "Charizard", "Flamethrower"))
-            Assert.Equal(227, WithWeather(f, f.rbSunny, "Charizard", "Flamethrower"))
-            Assert.Equal(76, WithWeather(f, f.rbRain, "Charizard", "Flamethrower"))
-            Assert.Equal(186, WithWeather(f, f.rbRain, "Blastoise", "Surf"))
+            ' Fire 150 (1.5x in sun, 0.5x in rain), Water 124 the other way; Solarbeam halved in rain.
+            Assert.Equal(150, WithWeather(f, f.rbNone, "Charizard", "Flamethrower"))
+            Assert.Equal(226, WithWeather(f, f.rbSunny, "Charizard", "Flamethrower"))
+            Assert.Equal(75, WithWeather(f, f.rbRain, "Charizard", "Flamethrower"))
+            Assert.Equal(185, WithWeather(f, f.rbRain, "Blastoise", "Surf"))
             Assert.Equal(62, WithWeather(f, f.rbSunny, "Blastoise", "Surf"))
             Assert.Equal(177, WithWeather(f, f.rbNone, "Venusaur", "Solarbeam"))
             Assert.Equal(89, WithWeather(f, f.rbRain, "Venusaur", "Solarbeam"))
