@@ -6,12 +6,6 @@
 ''' </summary>
 Public Class CalculatorChartTests
 
-    ''' <summary>Clicks the menu item and returns the window it opened.</summary>
-    Private Function Menu(Of T As BaseForm)(ByVal item As MenuItem) As T
-        item.PerformClick()
-        Return CType(mainForm.CurrentTopForm, T)
-    End Function
-
     ''' <summary>The shown columns of each row (the hidden first column left out), rows split by /.</summary>
     Private Function Shown(ByVal lv As ListView, Optional ByVal first As Integer = 1) As String
         Return String.Join("/", lv.Items.Cast(Of ListViewItem).Select(Function(it) String.Join(",", it.SubItems.Cast(Of ListViewItem.ListViewSubItem).Skip(first).Select(Function(s) s.Text))))
@@ -46,7 +40,7 @@ Public Class CalculatorChartTests
     <Fact>
     Public Sub StatsFromBaseStatsAndTheirHiddenPower()
         UI.Run(Sub()
-                   Dim f = Menu(Of Stats)(mainForm.miStats)
+                   Dim f = UI.OpenMenu(Of Stats)(mainForm.miStats)
                    ' Bulbasaur 45/49/49/65/65/45, L50, IVs 31, no EVs, Adamant (Att x1.1, SpA x0.9):
                    ' HP 121*50/100=60 +60 = 120; Att (64+5)*1.1 = 75.9 -> 75; SpA (80+5)*0.9 -> 76.
                    SetAll({f.txtChooseName, f.txtPersonality, f.txtLevel}, "Bulbasaur,Adamant,50")
@@ -74,7 +68,7 @@ Public Class CalculatorChartTests
     <Fact>
     Public Sub StatsRefusesBadIVsEVsAndAMissingLevel()
         UI.Run(Sub()
-                   Dim f = Menu(Of Stats)(mainForm.miStats)
+                   Dim f = UI.OpenMenu(Of Stats)(mainForm.miStats)
                    SetAll({f.txtChooseName, f.txtPersonality, f.txtLevel}, "Bulbasaur,Hardy,")
                    SetAll(IVBoxes(f), "31,31,31,31,31,31")
                    Assert.Equal({"Please enter a level!"}, UI.Answer(AddressOf f.cmdCalculate.PerformClick))
@@ -108,7 +102,7 @@ Public Class CalculatorChartTests
     <Fact>
     Public Sub IVRangesFromStatsAndTheirHiddenPower()
         UI.Run(Sub()
-                   Dim f = Menu(Of IV)(mainForm.miIV)
+                   Dim f = UI.OpenMenu(Of IV)(mainForm.miIV)
                    ' The Bulbasaur of the Stats test: each stat comes from IV 30 or 31.
                    SetAll({f.txtChooseName, f.txtPersonality, f.txtLevel}, "Bulbasaur,Adamant,50")
                    SetAll(IVBoxes(f), "120,75,69,76,85,65")
@@ -135,7 +129,7 @@ Public Class CalculatorChartTests
     <Fact>
     Public Sub IVsStopAtZeroAndRejectStatsNoIVGives()
         UI.Run(Sub()
-                   Dim f = Menu(Of IV)(mainForm.miIV)
+                   Dim f = UI.OpenMenu(Of IV)(mainForm.miIV)
                    SetAll({f.txtChooseName, f.txtPersonality, f.txtLevel}, "Gengar,Hardy,")
                    SetAll(IVBoxes(f), "22,9,11,20,12,16")
                    Assert.Equal({"Please enter a level!"}, UI.Answer(AddressOf f.cmdCalculate.PerformClick))
@@ -162,7 +156,7 @@ Public Class CalculatorChartTests
     <Fact>
     Public Sub HiddenPowerTypeAndPowerFromSixIVs()
         UI.Run(Sub()
-                   Dim f = Menu(Of HiddenPower)(mainForm.miHiddenPower)
+                   Dim f = UI.OpenMenu(Of HiddenPower)(mainForm.miHiddenPower)
                    ' All odd but Sp. Att: 1+2+4+8(Spd)+32 = 47, 47*15/63 = 11 Electric; all second bits: 70.
                    SetAll(IVBoxes(f), "31,31,31,30,31,31")
                    f.cmdCalculate.PerformClick()
@@ -189,7 +183,7 @@ Public Class CalculatorChartTests
     <Fact>
     Public Sub CatchRateByBallStatusAndHP()
         UI.Run(Sub()
-                   Dim f = Menu(Of CatchRate)(mainForm.miCatchRate)
+                   Dim f = UI.OpenMenu(Of CatchRate)(mainForm.miCatchRate)
                    f.txtChooseName.Text = "Bulbasaur"
                    Slide(f, 50)
                    ' Max HP with IV 15: 105*50/100 = 52 +60 = 112. Full HP, Poke Ball, rate 45:
@@ -229,7 +223,7 @@ Public Class CalculatorChartTests
     <Fact>
     Public Sub ExperienceForBeatingACreature()
         UI.Run(Sub()
-                   Dim f = Menu(Of Experience)(mainForm.miExperience)
+                   Dim f = UI.OpenMenu(Of Experience)(mainForm.miExperience)
                    Assert.False(f.cmdCalc.Enabled)
                    ' Bulbasaur base 64 at L10: 640/7 = 91; from a trainer 91*1.5 = 136; with a
                    ' Lucky Egg too 136*1.5 = 204.
@@ -259,7 +253,7 @@ Public Class CalculatorChartTests
     <Fact>
     Public Sub SecretBaseAndUnionRoomAvatarsFromTrainerID()
         UI.Run(Sub()
-                   Dim f = Menu(Of SecretBaseAvatar)(mainForm.miBaseAvatar)
+                   Dim f = UI.OpenMenu(Of SecretBaseAvatar)(mainForm.miBaseAvatar)
                    Assert.False(f.cmdCompute.Enabled)
                    ' 12345: low byte 57, 57 Mod 5 = 2; 12345 Mod 8 = 1.
                    f.txtID.Text = "12345"
@@ -281,7 +275,7 @@ Public Class CalculatorChartTests
     <Fact>
     Public Sub StrWeakChartWithAbilitiesThatChangeWeaknesses()
         UI.Run(Sub()
-                   Dim f = Menu(Of StrWeakChart)(mainForm.miStrWeak)
+                   Dim f = UI.OpenMenu(Of StrWeakChart)(mainForm.miStrWeak)
                    ' Shedinja, Bug/Ghost with Wonder Guard: only super-effective types hit it.
                    f.txtChooseName.Text = "Shedinja"
                    Assert.Equal("Dark,Fire,Flying,Ghost,Rock", Names(f.lst2xW))
@@ -308,7 +302,7 @@ Public Class CalculatorChartTests
     <Fact>
     Public Sub GraphicalStrWeakChartShowsTheTypeChart()
         UI.Run(Sub()
-                   Dim f = Menu(Of GraphStrWeakChart)(mainForm.miGraphStrWeak)
+                   Dim f = UI.OpenMenu(Of GraphStrWeakChart)(mainForm.miGraphStrWeak)
                    Assert.Equal(17, f.lstGraph.Items.Count)
                    ' Columns: Bug,Dark,Dragon,Electric,Fighting,Fire,Flying,Ghost,Grass,Ground,Ice,
                    ' Normal,Poison,Psychic,Rock,Steel,Water. O strong, X weak, # no effect, * physical.
@@ -324,7 +318,7 @@ Public Class CalculatorChartTests
     <Fact>
     Public Sub ExperienceChartAndTimeEstimates()
         UI.Run(Sub()
-                   Dim f = Menu(Of ExpChart)(mainForm.miExpChart)
+                   Dim f = UI.OpenMenu(Of ExpChart)(mainForm.miExpChart)
                    ' Bulbasaur (medium slow): L5 = 6/5*125 - 15*25 + 500 - 140 = 135, L50 = 117360.
                    ' 117225 XP at 79/s = 1484 s (24 min), at 43/s = 2726 s (45 min).
                    f.txtChooseName.Text = "Bulbasaur"
@@ -357,7 +351,7 @@ Public Class CalculatorChartTests
     <Fact>
     Public Sub AbilitiesShowTheirDescriptions()
         UI.Run(Sub()
-                   Dim f = Menu(Of Ability)(mainForm.MenuItem1)
+                   Dim f = UI.OpenMenu(Of Ability)(mainForm.MenuItem1)
                    Assert.Equal(76, f.lstAbility.Items.Count)
                    For Each name As String In {"Levitate", "Wonder Guard", "Air Lock", "Thick Fat"}
                        f.txtMove.Text = name
@@ -371,7 +365,7 @@ Public Class CalculatorChartTests
     <Fact>
     Public Sub PokemonEVsBestSpotsAndFindLocations()
         UI.Run(Sub()
-                   Dim f = Menu(Of PokemonEV)(mainForm.miPokemonEV)
+                   Dim f = UI.OpenMenu(Of PokemonEV)(mainForm.miPokemonEV)
                    Assert.False(f.cmdFind.Enabled)
                    ' Columns HP, Att, Def, Sp A, Sp D, Spd: Gengar gives 3 Sp. Att, Zubat 1 Speed.
                    f.txtChooseName.Text = "Gengar"
@@ -392,7 +386,7 @@ Public Class CalculatorChartTests
     <Fact>
     Public Sub PokemonLocationsAndTheirMaps()
         UI.Run(Sub()
-                   Dim f = Menu(Of PokemonLocations)(mainForm.miPokemonLocations)
+                   Dim f = UI.OpenMenu(Of PokemonLocations)(mainForm.miPokemonLocations)
                    f.txtChooseName.Text = "Magikarp"
                    Assert.StartsWith("R/S/E: Route 102", f.txtLocation.Text)
                    f.txtChooseName.Text = "Gengar"

@@ -3,11 +3,6 @@ Imports System.Reflection
 ''' <summary>Search > Moves, HMs/TMs, All Info; Calculate > Damage; Quiz > Take It!, Scores.</summary>
 Public Class MovesDamageSearchQuizTests
 
-    Private Function OpenMenu(Of T As BaseForm)(item As MenuItem) As T
-        item.PerformClick()
-        Return mainForm.MdiChildren.OfType(Of T)().Last()
-    End Function
-
     Private Function Cells(lv As ListView, i As Integer) As String()
         Return lv.Items(i).SubItems.Cast(Of ListViewItem.ListViewSubItem)().Select(Function(s) s.Text).ToArray()
     End Function
@@ -19,7 +14,7 @@ Public Class MovesDamageSearchQuizTests
     <Fact>
     Public Sub SearchMovesShowsEveryMoveAndItsData()
         UI.Run(Sub()
-            Dim f = OpenMenu(Of Moves)(mainForm.miMoves)
+            Dim f = UI.OpenMenu(Of Moves)(mainForm.miMoves)
             Assert.Equal(354, f.lstMoves.Items.Count)
             For i As Integer = 0 To f.lstMoves.Items.Count - 1
                 Assert.Equal(tblMoves.Rows(i)("Move"), f.lstMoves.Items(i))
@@ -38,7 +33,7 @@ Public Class MovesDamageSearchQuizTests
     <Fact>
     Public Sub SearchMachinesShowsEachTMAndHMWithItsMoveAndLocation()
         UI.Run(Sub()
-            Dim f = OpenMenu(Of HMTM)(mainForm.miHMTM)
+            Dim f = UI.OpenMenu(Of HMTM)(mainForm.miHMTM)
             Assert.Equal(58, f.lstMoves.Items.Count)
             f.txtMove.Text = "TM 26"
             Assert.Equal("Seafloor Cavern", f.txtLocation.Text)
@@ -80,7 +75,7 @@ Public Class MovesDamageSearchQuizTests
     <Fact>
     Public Sub CalculateDamageGivesOpponentHPAndDamageRange()
         UI.Run(Sub()
-            Dim f = OpenMenu(Of Damage)(mainForm.miDamage)
+            Dim f = UI.OpenMenu(Of Damage)(mainForm.miDamage)
             ' Pikachu (Sp A 77) Thunderbolt on Gyarados (Sp D 120, HP 170), both level 50:
             ' (22*77*95/120/50 + 2) * 1.5 STAB * 4 = 172.9; low roll * 217/255 = 147.2.
             Pick(f, "Pikachu", "Thunderbolt", "Gyarados")
@@ -93,7 +88,7 @@ Public Class MovesDamageSearchQuizTests
     <Fact>
     Public Sub DamageMovesComeFromTheAttackersLearnsetWithPowerOnly()
         UI.Run(Sub()
-            Dim f = OpenMenu(Of Damage)(mainForm.miDamage)
+            Dim f = UI.OpenMenu(Of Damage)(mainForm.miDamage)
             f.txtChooseName.Text = "Bulbasaur"
             Dim moves = f.cboMove.Items.Cast(Of String).ToList()
             ' Level-up, machine, egg and tutor moves; status moves (AP "-") are left out.
@@ -115,7 +110,7 @@ Public Class MovesDamageSearchQuizTests
     <Fact>
     Public Sub DamageFollowsTypeEffectivenessAndSTAB()
         UI.Run(Sub()
-            Dim f = OpenMenu(Of Damage)(mainForm.miDamage)
+            Dim f = UI.OpenMenu(Of Damage)(mainForm.miDamage)
             ' Lv 50 Machamp (Att 165) Cross Chop on Snorlax (Def 85, HP 235):
             ' (22*165*100/85/50 + 2) * 1.5 * 2 = 262.2.
             Pick(f, "Machamp", "Cross Chop", "Snorlax")
@@ -138,7 +133,7 @@ Public Class MovesDamageSearchQuizTests
     <Fact>
     Public Sub DamageAbilitiesLevitateThickFatSoundproofDampAndOthers()
         UI.Run(Sub()
-            Dim f = OpenMenu(Of Damage)(mainForm.miDamage)
+            Dim f = UI.OpenMenu(Of Damage)(mainForm.miDamage)
             Assert.Equal(500, MaxOf(f, "Groudon", "Earthquake", "Pikachu"))
             Assert.Equal(0, MaxOf(f, "Groudon", "Earthquake", "Gengar"))
             ' Thick Fat halves Fire: (22*141*95/130/50 + 2) * 1.5 * 0.5 = 35.5.
@@ -199,7 +194,7 @@ Public Class MovesDamageSearchQuizTests
     <Fact>
     Public Sub DamageWeatherCriticalHitStagesAndConditionBoxes()
         UI.Run(Sub()
-            Dim f = OpenMenu(Of Damage)(mainForm.miDamage)
+            Dim f = UI.OpenMenu(Of Damage)(mainForm.miDamage)
             ' Fire 150 (1.5x in sun, 0.5x in rain), Water 124 the other way; Solarbeam halved in rain.
             Assert.Equal(150, WithWeather(f, f.rbNone, "Charizard", "Flamethrower"))
             Assert.Equal(226, WithWeather(f, f.rbSunny, "Charizard", "Flamethrower"))
@@ -253,7 +248,7 @@ Public Class MovesDamageSearchQuizTests
     <Fact>
     Public Sub DamageRefusesIVsOver31AndEVsOver255()
         UI.Run(Sub()
-            Dim f = OpenMenu(Of Damage)(mainForm.miDamage)
+            Dim f = UI.OpenMenu(Of Damage)(mainForm.miDamage)
             Pick(f, "Pikachu", "Thunderbolt", "Gyarados")
             Assert.Equal({"IV cannot be greater than 31!"}, UI.Answer(Sub() f.txtDefense.Text = "32"))
             Assert.False(f.cmdCalculate.Enabled)
@@ -283,7 +278,7 @@ Public Class MovesDamageSearchQuizTests
     <Fact>
     Public Sub SearchAllInfoFiltersSortsAndOpensPlan()
         UI.Run(Sub()
-            Dim f = OpenMenu(Of AllInfo)(mainForm.miAllInfo)
+            Dim f = UI.OpenMenu(Of AllInfo)(mainForm.miAllInfo)
             Assert.Equal(386, f.lvInfo.Items.Count)
             Assert.Equal("386 Rows Selected", f.lblCount.Text)
             f.cboType1.SelectedItem = "Fire"
@@ -307,7 +302,7 @@ Public Class MovesDamageSearchQuizTests
     <Fact>
     Public Sub AllInfoFiltersByNameBreedingExperienceAbilityStatsAndStrength()
         UI.Run(Sub()
-            Dim f = OpenMenu(Of AllInfo)(mainForm.miAllInfo)
+            Dim f = UI.OpenMenu(Of AllInfo)(mainForm.miAllInfo)
             f.txtChooseName.Text = "Raichu" : f.cmdSelect.PerformClick()
             f.txtChooseName.Text = "Pikachu" : f.cmdSelect.PerformClick()
             Refresh(f)
@@ -354,7 +349,7 @@ Public Class MovesDamageSearchQuizTests
     <Fact>
     Public Sub AllInfoMoveFiltersAndTutorBoxes()
         UI.Run(Sub()
-            Dim f = OpenMenu(Of AllInfo)(mainForm.miAllInfo)
+            Dim f = UI.OpenMenu(Of AllInfo)(mainForm.miAllInfo)
             f.txtMove.Text = "Softboiled" : f.cmdSelect2.PerformClick()
             Refresh(f)
             Assert.Equal({"Blissey", "Chansey"}, Names(f.lvInfo))
@@ -441,7 +436,7 @@ Public Class MovesDamageSearchQuizTests
     Public Sub TakeTheQuizStoresNameAndScore()
         UI.Run(Sub()
             Try
-                Dim f = OpenMenu(Of TakeIt)(mainForm.miTakeIt)
+                Dim f = UI.OpenMenu(Of TakeIt)(mainForm.miTakeIt)
                 ' Right, wrong, timed out in turn: questions 1, 4, 7 and 10 are right.
                 Dim texts = TakeQuiz(f, "Quiz Taker", Function(q) {"right", "wrong", "time"}((q - 1) Mod 3))
                 Assert.Equal("Quiz Taker", tblMisc.Rows(4)("Value"))
@@ -455,7 +450,7 @@ Public Class MovesDamageSearchQuizTests
                 Assert.True(mainForm.miSearch.Enabled And mainForm.miCalculate.Enabled)
                 f.Close()
                 ' The stored name is offered next time.
-                f = OpenMenu(Of TakeIt)(mainForm.miTakeIt)
+                f = UI.OpenMenu(Of TakeIt)(mainForm.miTakeIt)
                 Assert.Equal("Quiz Taker", f.txtName.Text)
                 f.Close()
             Finally
@@ -468,7 +463,7 @@ Public Class MovesDamageSearchQuizTests
     Public Sub QuizAsksForANameAndAnAnswerAndClosingMidQuizFreesTheMenus()
         UI.Run(Sub()
             Try
-                Dim f = OpenMenu(Of TakeIt)(mainForm.miTakeIt)
+                Dim f = UI.OpenMenu(Of TakeIt)(mainForm.miTakeIt)
                 Assert.Equal({"Please enter a name!"}, UI.Answer(AddressOf f.cmdBegin.PerformClick))
                 f.txtName.Text = "Mid Quiz"
                 f.cmdBegin.PerformClick()
@@ -491,14 +486,14 @@ Public Class MovesDamageSearchQuizTests
     Public Sub ScoresShowTotalsQuizzesAndPercentAcrossQuizzes()
         UI.Run(Sub()
             Try
-                Dim f = OpenMenu(Of TakeIt)(mainForm.miTakeIt)
+                Dim f = UI.OpenMenu(Of TakeIt)(mainForm.miTakeIt)
                 TakeQuiz(f, "O'Score", Function(q) If(q <= 7, "right", "wrong"))
                 f.Close()
-                f = OpenMenu(Of TakeIt)(mainForm.miTakeIt)
+                f = UI.OpenMenu(Of TakeIt)(mainForm.miTakeIt)
                 TakeQuiz(f, "O'Score", Function(q) If(q <= 3, "right", "time"))
                 f.Close()
                 ' A second quiz under the same name adds to the stored row: 100 of 200.
-                Dim s = OpenMenu(Of Scores)(mainForm.miScores)
+                Dim s = UI.OpenMenu(Of Scores)(mainForm.miScores)
                 Dim item = s.lvScores.Items.Cast(Of ListViewItem)().Single(Function(i) i.Text = "O'Score")
                 Assert.Equal({"O'Score", "100", "2", "50.0%"}, Cells(s.lvScores, item.Index))
                 s.Close()

@@ -104,8 +104,9 @@ Friend Module UI
         Return form
     End Function
 
-    ''' <summary>Lets the window handle the messages that are waiting.</summary>
-    Friend Sub Pump()
-        Application.DoEvents()
-    End Sub
+    ''' <summary>Clicks the menu item and returns the child window it opened.</summary>
+    Friend Function OpenMenu(Of T As BaseForm)(ByVal item As MenuItem) As T
+        item.PerformClick()
+        Return mainForm.MdiChildren.OfType(Of T)().Last()
+    End Function
 End Module
