@@ -113,8 +113,10 @@ Public Class Analyzer
             If lvSelected.Items.Count < 6 Then 'Make sure there are no more than 6 pokes in selected
                 ' A ListViewItem can belong to only one ListView at a time, so a clone is added
                 ' and the original is removed afterwards.
-                lvSelected.Items.Add(selected(0).Clone) 'Add to selected
-                lvData.Items.Remove(lvData.SelectedItems(0)) 'Remove from lvData
+                ' Held first: the clone comes selected and its list's handler deselects the original.
+                Dim item As ListViewItem = selected(0)
+                lvSelected.Items.Add(item.Clone) 'Add to selected
+                lvData.Items.Remove(item) 'Remove from lvData
             Else : MsgBox("You may only analyze up to 6 Pokemon total!", MsgBoxStyle.OKOnly + MsgBoxStyle.Information)
             End If
         End If
@@ -129,8 +131,9 @@ Public Class Analyzer
     Private Sub cmdDeselect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDeselect.Click
         Dim selected As New ListView.SelectedListViewItemCollection(lvSelected)
         If selected.Count = 1 Then 'If there is a pokemon selected
-            lvData.Items.Add(selected(0).Clone) 'Add to Data
-            lvSelected.Items.Remove(lvSelected.SelectedItems(0)) 'Remove from lvSelected
+            Dim item As ListViewItem = selected(0)
+            lvData.Items.Add(item.Clone) 'Add to Data
+            lvSelected.Items.Remove(item) 'Remove from lvSelected
         End If
     End Sub
 

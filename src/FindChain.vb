@@ -182,7 +182,7 @@ Public Class FindChain
 
     ''' <summary>
     ''' Appends to valid rather than replacing it. Afterwards it drops the creature itself and,
-    ''' unless the box is checked, the entry "370".
+    ''' unless the box is checked, Smeargle ("235").
     ''' </summary>
     Private Function GetValid(ByVal pokeint As Integer, ByVal valid As ArrayList) As ArrayList
         Dim poke1 As String = tblPokemon.Rows(pokeint).Item("BreedingA")
@@ -206,7 +206,7 @@ Public Class FindChain
 
         valid.Remove(tblPokemon.Rows(pokeint).Item("No"))
         If Not cbSmeargle.Checked Then
-            valid.Remove("370")
+            valid.Remove("235")
         End If
 
         valid = RemoveEvolution(pokeint, valid)
@@ -219,46 +219,41 @@ Public Class FindChain
         Dim x As Integer = 0
         evol = tblPokemon.Rows(pokeint).Item("Evolution")
 
-        ' These families are removed by fixed numbers. Every other creature is handled by parsing
-        ' its Evolution text.
+        ' These families are removed by fixed numbers (national, as text like valid's entries).
+        ' Every other creature is handled by parsing its Evolution text.
         Select Case CInt(tblPokemon.Rows(pokeint).Item("No"))
-            Case 14, 15, 16 'Kakuna
-                valid.Remove(14)
-                valid.Remove(15)
-                valid.Remove(16)
-            Case 42, 43, 44 'Golbat
-                valid.Remove(42)
-                valid.Remove(43)
-                valid.Remove(44)
-            Case 89, 90, 91, 88 'Grimer
-                valid.Remove(88)
-                valid.Remove(89)
-                valid.Remove(90)
-                valid.Remove(91)
-            Case 176, 177, 178 'Togepi
-                valid.Remove(176)
-                valid.Remove(177)
-                valid.Remove(178)
-            Case 247, 248, 249 'Larvitar
-                valid.Remove(247)
-                valid.Remove(248)
-                valid.Remove(249)
-            Case 255, 256, 344 'Torchic
-                valid.Remove(344)
-                valid.Remove(255)
-                valid.Remove(256)
-            Case 288, 289, 290, 291, 341, 342 'Lotad, Seedot, 341&342 were from a typo before it was fixed
-                valid.Remove(288)
-                valid.Remove(289)
-                valid.Remove(290)
-                valid.Remove(291)
-                valid.Remove(341)
-                valid.Remove(342)
-            Case 371, 372, 274, 275 'Snorunt, 274 & 275 were from a typo before it was fixed
-                valid.Remove(371)
-                valid.Remove(372)
-                valid.Remove(274)
-                valid.Remove(275)
+            Case 13, 14, 15 'Kakuna
+                valid.Remove("13")
+                valid.Remove("14")
+                valid.Remove("15")
+            Case 41, 42, 169 'Golbat
+                valid.Remove("41")
+                valid.Remove("42")
+                valid.Remove("169")
+            Case 88, 89 'Grimer
+                valid.Remove("88")
+                valid.Remove("89")
+            Case 175, 176 'Togepi
+                valid.Remove("175")
+                valid.Remove("176")
+            Case 246, 247, 248 'Larvitar
+                valid.Remove("246")
+                valid.Remove("247")
+                valid.Remove("248")
+            Case 255, 256, 257 'Torchic
+                valid.Remove("255")
+                valid.Remove("256")
+                valid.Remove("257")
+            Case 270, 271, 272, 273, 274, 275 'Lotad, Seedot
+                valid.Remove("270")
+                valid.Remove("271")
+                valid.Remove("272")
+                valid.Remove("273")
+                valid.Remove("274")
+                valid.Remove("275")
+            Case 361, 362 'Snorunt
+                valid.Remove("361")
+                valid.Remove("362")
             Case Else
                 If evol <> "N/A" Then
                     If evol.StartsWith("N/A") Then

@@ -136,7 +136,7 @@ Public Class MoveSuggestion
 
     Private Sub LoadAnnoyer()
         checkMoves = GetSplitData("Spider Web,Bind,Block,Clamp,Confuse Ray,Curse,Destiny Bond,Detect," & _
-        "Disable,Double Team,Encore,Endure,Haze,Grudge,Hypnosis,Imprision,Leech Seed,Light Screen," & _
+        "Disable,Double Team,Encore,Endure,Haze,Grudge,Hypnosis,Imprison,Leech Seed,Light Screen," & _
         "Lovely Kiss,Magic Coat,Mean Look,Minimize,Protect,Recover,Reflect,Sing,Sleep Powder," & _
         "Smokescreen,Softboiled,Spikes,Spore,Stun Spore,Substitute,Supersonic,Swagger,Sweet Kiss," & _
         "Teeter Dance,Thunder Wave,Toxic,Whirlwind,Will-O-Wisp,Yawn,Grasswhistle,Wrap")

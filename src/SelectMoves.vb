@@ -303,7 +303,7 @@ Public Class SelectMoves
     End Sub
 
     ''' <summary>
-    ''' Removes from lstMoves every entry that begins with a selected move's bare name. This stops
+    ''' Removes from lstMoves every entry whose bare name is a selected move's bare name. This stops
     ''' the same move from being offered again under another suffix, for example "Counter" after
     ''' "Counter***" is picked.
     ''' </summary>
@@ -314,7 +314,7 @@ Public Class SelectMoves
             ' Walks backwards so that RemoveAt does not shift entries that have not been checked
             ' yet.
             For j = Me.lstMoves.Items.Count - 1 To 0 Step -1
-                If CBool(Me.lstMoves.Items(j).StartsWith(Me.lstSelected.Items(i).Trim("*").Trim("!").Trim("#"))) = True Then
+                If CBool(Me.lstMoves.Items(j).Trim("*").Trim("!").Trim("#") = Me.lstSelected.Items(i).Trim("*").Trim("!").Trim("#")) = True Then
                     Me.lstMoves.Items.RemoveAt(j)
                 End If
             Next

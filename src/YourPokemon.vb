@@ -134,32 +134,32 @@ Partial Public Class YourPokemon
 
         ' Each point of EV counts as floor(EV/4), so 252 adds 63. HP = (2*base + IV + EV/4) *
         ' level / 100 + 10 + level. Example: base 45, IV 31, EV 252, level 50 gives 184 * 50 / 100
-        ' + 60 = 152. HP is not floored; CInt rounds any fraction to nearest, ties to even.
-        newhp = CInt((((((tblPokemon.Rows(xxId)("HP") * 2) + tblMyPokemon.Rows(currentSelected)("HP")) _
-                + (Floor(evhp / 4))) * xxLevel) / 100) + 10 + xxLevel)
+        ' + 60 = 152. Each division is floored, as in the game.
+        newhp = CInt(Floor((((((tblPokemon.Rows(xxId)("HP") * 2) + tblMyPokemon.Rows(currentSelected)("HP")) _
+                + (Floor(evhp / 4))) * xxLevel) / 100)) + 10 + xxLevel)
         ' Calculate Attack
-        att = CInt(Floor(CDbl(((((tblPokemon.Rows(xxId)("Att") * 2) + tblMyPokemon.Rows(currentSelected)("Att")) _
-                + (Floor(evatt / 4))) * xxLevel / 100 + 5) * _
+        att = CInt(Floor(CDbl((Floor((((tblPokemon.Rows(xxId)("Att") * 2) + tblMyPokemon.Rows(currentSelected)("Att")) _
+                + (Floor(evatt / 4))) * xxLevel / 100) + 5) * _
         tblPersonality.Rows(xxId2)("Att"))))
 
         ' Calculate Defense
-        def = CInt(Floor(CDbl(((((tblPokemon.Rows(xxId)("Def") * 2) + tblMyPokemon.Rows(currentSelected)("Def")) _
-                + (Floor(evdef / 4))) * xxLevel / 100 + 5) * _
+        def = CInt(Floor(CDbl((Floor((((tblPokemon.Rows(xxId)("Def") * 2) + tblMyPokemon.Rows(currentSelected)("Def")) _
+                + (Floor(evdef / 4))) * xxLevel / 100) + 5) * _
         tblPersonality.Rows(xxId2)("Def"))))
 
         ' Calculate Speed
-        spd = CInt(Floor(CDbl(((((tblPokemon.Rows(xxId)("Spd") * 2) + tblMyPokemon.Rows(currentSelected)("Spd")) _
-                + (Floor(evspd / 4))) * xxLevel / 100 + 5) * _
+        spd = CInt(Floor(CDbl((Floor((((tblPokemon.Rows(xxId)("Spd") * 2) + tblMyPokemon.Rows(currentSelected)("Spd")) _
+                + (Floor(evspd / 4))) * xxLevel / 100) + 5) * _
         tblPersonality.Rows(xxId2)("Spd"))))
 
         ' Calculate Special Attack
-        spaa = CInt(Floor(CDbl(((((tblPokemon.Rows(xxId)("Sp A") * 2) + tblMyPokemon.Rows(currentSelected)("Sp A")) _
-                + (Floor(evspaa / 4))) * xxLevel / 100 + 5) * _
+        spaa = CInt(Floor(CDbl((Floor((((tblPokemon.Rows(xxId)("Sp A") * 2) + tblMyPokemon.Rows(currentSelected)("Sp A")) _
+                + (Floor(evspaa / 4))) * xxLevel / 100) + 5) * _
         tblPersonality.Rows(xxId2)("Sp A"))))
 
         ' Calculate Special Defense
-        spad = CInt(Floor(CDbl(((((tblPokemon.Rows(xxId)("Sp D") * 2) + tblMyPokemon.Rows(currentSelected)("Sp D")) _
-                + (Floor(evspad / 4))) * xxLevel / 100 + 5) * _
+        spad = CInt(Floor(CDbl((Floor((((tblPokemon.Rows(xxId)("Sp D") * 2) + tblMyPokemon.Rows(currentSelected)("Sp D")) _
+                + (Floor(evspad / 4))) * xxLevel / 100) + 5) * _
         tblPersonality.Rows(xxId2)("Sp D"))))
 
         'remove old values
