@@ -47,18 +47,13 @@ Public Class PlanTeamTests
         Return texts
     End Function
 
-    Private Function Child(Of T As Form)() As T
-        Return mainForm.MdiChildren.OfType(Of T)().Last()
-    End Function
-
     Private Function Row(ByVal list As ListView, ByVal i As Integer) As String
         Return String.Join("|", list.Items(i).SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(s) s.Text))
     End Function
 
     ''' <summary>Opens Plan from the menu with the creature chosen and the four moves picked.</summary>
     Private Function PlanWith(ByVal pokemon As String, ByVal ParamArray moves() As String) As Plan
-        mainForm.miPlan.PerformClick()
-        Dim plan = Child(Of Plan)()
+        Dim plan = UI.OpenMenu(Of Plan)(mainForm.miPlan)
         plan.lstPokemon.SelectedItem = pokemon
         If moves.Length > 0 Then Drive(AddressOf plan.cmdChoose.PerformClick, moves)
         Return plan
@@ -114,14 +109,12 @@ Public Class PlanTeamTests
                        Next
                        plan.Close()
 
-                       mainForm.miYourPokemon.PerformClick()
-                       Dim yours = Child(Of YourPokemon)()
+                       Dim yours = UI.OpenMenu(Of YourPokemon)(mainForm.miYourPokemon)
                        SelectNamed(yours.lvData, "T6 Sparky")
                        Assert.Equal("Counter***|Hidden Power* (Ice)|Thunder|Thunderbolt*", Row(yours.lvMoves, 0))
                        Assert.Equal("fast", yours.txtComments.Text)
                        yours.Close()
-                       mainForm.miAnalyzer.PerformClick()
-                       Dim analyzer = Child(Of Analyzer)()
+                       Dim analyzer = UI.OpenMenu(Of Analyzer)(mainForm.miAnalyzer)
                        SelectNamed(analyzer.lvData, "T6 Sparky")
                        analyzer.cmdSelect.PerformClick()
                        analyzer.cmdAnalyze.PerformClick()
@@ -187,7 +180,7 @@ Public Class PlanTeamTests
     Private Function Chain(ByVal plan As Plan, ByVal box As CheckBox, Optional ByVal smeargle As Boolean = False) As String
         box.Checked = True
         plan.cmdFindChain.PerformClick()
-        Dim found = Child(Of FindChain)()
+        Dim found = UI.Child(Of FindChain)()
         If smeargle Then found.cbSmeargle.Checked = True : found.cmdFind.PerformClick()
         Dim text As String = found.txtChain.Text
         found.Close()
@@ -216,7 +209,7 @@ Public Class PlanTeamTests
         UI.Run(Sub()
                    Dim plan = PlanWith("Vulpix")
                    plan.cmdMoveSuggest.PerformClick()
-                   Dim ms = Child(Of MoveSuggestion)()
+                   Dim ms = UI.Child(Of MoveSuggestion)()
                    ms.cboSelect.SelectedItem = "Annoyer"
                    Assert.Contains("Imprison (Psychic)", ms.txtResults.Text)
                    Assert.Contains("Confuse Ray (Ghost)", ms.txtResults.Text)
@@ -238,21 +231,20 @@ Public Class PlanTeamTests
                        plan.cboPersonality.SelectedItem = plan.cboPersonality.Items.Cast(Of String).First(Function(p) p.EndsWith("-> Adamant"))
                        Drive(AddressOf plan.cmdSave.PerformClick, save:={"Physical Sweeper", "T6 Rocky", "first"})
                        plan.Close()
-                       mainForm.miYourPokemon.PerformClick()
-                       Dim yours = Child(Of YourPokemon)()
+                       Dim yours = UI.OpenMenu(Of YourPokemon)(mainForm.miYourPokemon)
                        SelectNamed(yours.lvData, "T6 Rocky")
                        yours.cmdSetIV.PerformClick()
-                       Dim ivs = Child(Of SetIVs)()
+                       Dim ivs = UI.Child(Of SetIVs)()
                        ivs.txtLevel.Text = "35" : ivs.txtHP.Text = "10" : ivs.txtAttack.Text = "20" : ivs.txtDefense.Text = "5"
                        ivs.txtSpeed.Text = "0" : ivs.txtSpecialA.Text = "15" : ivs.txtSpecialD.Text = "31"
                        Assert.Equal({"Update successful!"}, Drive(AddressOf ivs.cmdSave.PerformClick))
                        ' Larvitar 50/64/50/45/50/41, level 35, Adamant: HP 110*35/100=38+45=83,
                        ' Att (51+5)*1.1=61, Def 36+5=41, SpA (36+5)*0.9=36, SpD 45+5=50, Spd 28+5=33.
-                       yours = Child(Of YourPokemon)()
+                       yours = UI.Child(Of YourPokemon)()
                        Assert.Equal("83|83|61|41|36|50|33|304", Row(yours.lvStats, 0))
 
                        yours.cmdTrack.PerformClick()
-                       Dim evs = Child(Of TrackEVs)()
+                       Dim evs = UI.Child(Of TrackEVs)()
                        evs.txtEVAtt.Text = "250" : evs.txtEVHP.Text = "200"
                        evs.lstPokemon.SelectedItem = "Machoke" : evs.cbBoth.Checked = True
                        Assert.Equal({"No more than 255 EVs can be assigned to each stat!"}, Drive(AddressOf evs.cmdAdd.PerformClick))
@@ -263,16 +255,16 @@ Public Class PlanTeamTests
                        Assert.Equal("510", evs.txtEVTotal.Text)
                        evs.cmdDone.PerformClick()
                        ' 255 HP EVs add 63 * 35 / 100 = 22 (HP 105); 255 Att EVs add 22 (Att (73+5)*1.1=85).
-                       yours = Child(Of YourPokemon)()
+                       yours = UI.Child(Of YourPokemon)()
                        Assert.Equal("105|105|85|41|36|50|33|350", Row(yours.lvStats, 0))
 
                        yours.cmdEdit.PerformClick()
-                       plan = Child(Of Plan)()
+                       plan = UI.Child(Of Plan)()
                        Assert.False(plan.lstPokemon.Enabled)
                        Assert.Equal("Bite", plan.txtMove1.Text)
                        Assert.EndsWith("-> Adamant", plan.cboPersonality.Text)
                        Assert.Equal({"Update successful!"}, Drive(AddressOf plan.cmdSave.PerformClick, save:={Nothing, Nothing, "second"}))
-                       yours = Child(Of YourPokemon)()
+                       yours = UI.Child(Of YourPokemon)()
                        Assert.Equal("second", yours.txtComments.Text)
                        Assert.Equal("105|105|85|41|36|50|33|350", Row(yours.lvStats, 0))
 
@@ -293,8 +285,7 @@ Public Class PlanTeamTests
                        Store("Larvitar", "T6 A", "Earthquake*,Bite,Rock Slide,Leer")
                        Store("Pikachu", "T6 B", "Thunderbolt,Growl,Thunder Wave,Quick Attack")
                        For i = 3 To 7 : Store("Pikachu", "T6 X" & i, "Thunder,Growl,Slam,Agility") : Next
-                       mainForm.miAnalyzer.PerformClick()
-                       Dim an = Child(Of Analyzer)()
+                       Dim an = UI.OpenMenu(Of Analyzer)(mainForm.miAnalyzer)
                        Assert.Equal({"You must select at least one Pokemon in order to analyze!"}, Drive(AddressOf an.cmdAnalyze.PerformClick))
                        For Each n In {"T6 A", "T6 B", "T6 X3", "T6 X4", "T6 X5", "T6 X6"}
                            SelectNamed(an.lvData, n) : an.cmdSelect.PerformClick()

@@ -104,9 +104,14 @@ Friend Module UI
         Return form
     End Function
 
+    ''' <summary>The child window of this kind opened last.</summary>
+    Friend Function Child(Of T As Form)() As T
+        Return mainForm.MdiChildren.OfType(Of T)().Last()
+    End Function
+
     ''' <summary>Clicks the menu item and returns the child window it opened.</summary>
     Friend Function OpenMenu(Of T As BaseForm)(ByVal item As MenuItem) As T
         item.PerformClick()
-        Return mainForm.MdiChildren.OfType(Of T)().Last()
+        Return Child(Of T)()
     End Function
 End Module
