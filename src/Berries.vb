@@ -3,6 +3,10 @@ Public Class Berries
     Dim tblData As New DataTable
 
     Private Sub Berries_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        CheckColor()
+        CheckControlsColor()
+        SetColor()
+        SetID()
         SetupListView(lvBerry, "Route,No,Berry,When To Water,Time Left,Pick", "60,35,90,120,120,45")
 
         tblData.Columns.Add("Route")

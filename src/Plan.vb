@@ -246,6 +246,9 @@ Partial Public Class Plan
             data.Add(txtMove4.Text)
         End If
         choose.PassData = data
+        ' Emptied first, so a cancelled dialog (which hands nothing back) leaves the moves as they
+        ' were.
+        PassData = New ArrayList()
         choose.ShowDialog()
         ' Moves are replaced only when exactly four come back. Save is enabled either way.
         If moveList.Count = 4 Then

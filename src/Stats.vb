@@ -183,6 +183,15 @@ Public Class Stats
         mainForm.NewForm(hPower)
     End Sub
 
+    Private Sub cmdClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdClear.Click
+        For i As Integer = 0 To Me.Controls.Count - 1
+            ' The two search boxes are kept so the list selections stay.
+            If TypeOf Me.Controls(i) Is TextBox And Me.Controls(i).Name <> "txtChooseName" And Me.Controls(i).Name <> "txtPersonality" Then
+                Me.Controls(i).Text = ""
+            End If
+        Next
+    End Sub
+
     Private Sub txtLevel_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtLevel.TextChanged
         If txtLevel.Text <> "" Then
             ' This keeps the level between 1 and 100. Setting Text raises this event again, and

@@ -61,6 +61,10 @@ Public Class CalculatorChartTests
                    Assert.Equal("504", f.txtEVTotal.Text)
                    f.cmdCalculate.PerformClick()
                    Assert.Equal("135,76,80,182,95,178,746", Shown(f.lvStats))
+                   ' Clear empties the level, IV and EV boxes and keeps the two search boxes.
+                   f.cmdClear.PerformClick()
+                   Assert.All(IVBoxes(f).Concat(EVBoxes(f)).Concat({f.txtLevel}), Sub(b) Assert.Equal("", b.Text))
+                   Assert.Equal({"Gengar", "Timid"}, {f.txtChooseName.Text, f.txtPersonality.Text})
                    f.Close()
                End Sub)
     End Sub
@@ -379,6 +383,10 @@ Public Class CalculatorChartTests
                    Assert.Equal("Zubat", loc.lstPokemon.SelectedItem)
                    Assert.Contains("Granite Cave", loc.txtLocation.Text)
                    loc.Close()
+                   f.txtChooseName.Text = "Raichu"
+                   Assert.Equal("Raichu,0,0,0,0,0,3", Shown(f.lvStats, 0))
+                   f.txtChooseName.Text = "Electrode"
+                   Assert.Equal("Electrode,0,0,0,0,0,2", Shown(f.lvStats, 0))
                    f.Close()
                End Sub)
     End Sub

@@ -57,9 +57,13 @@ Public Class MainWindowTests
     Public Sub CloseAllClosesEveryWindowAndExitClosesTheProgram()
         UI.Run(Sub()
                    Dim faq = UI.Open(Of FAQ)()
+                   Dim berries = UI.Open(Of Berries)()
                    Dim about = UI.Open(Of About)()
+                   ' Closing a calendar unregisters that calendar and no other window.
+                   UI.Open(Of Berries)().Close()
                    mainForm.miCloseAll.PerformClick()
                    Assert.True(faq.IsDisposed)
+                   Assert.True(berries.IsDisposed)
                    Assert.True(about.IsDisposed)
                    Assert.False(mainForm.miEdit.Enabled)
 

@@ -98,8 +98,16 @@ Public Class PlanTeamTests
                        Assert.Equal({False, True, False, True}, {plan.cbMove1.Visible, plan.cbMove2.Visible, plan.cbMove3.Visible, plan.cbMove4.Visible})
                        plan.cboHiddenPower.SelectedItem = "Ice"
                        Assert.Equal({"Save successful!"}, Drive(AddressOf plan.cmdSave.PerformClick, save:={"Special Sweeper", "T6 Sparky", "fast"}))
+                       Dim moves = {plan.txtMove1.Text, plan.txtMove2.Text, plan.txtMove3.Text, plan.txtMove4.Text}
+                       Dim cancelChoose = Sub()
+                                              Drive(AddressOf plan.cmdChoose.PerformClick, choose:=Sub(s) s.cmdCancel.PerformClick())
+                                              Assert.Equal(moves, {plan.txtMove1.Text, plan.txtMove2.Text, plan.txtMove3.Text, plan.txtMove4.Text})
+                                          End Sub
+                       cancelChoose()
                        Assert.Contains("already in the database", Drive(AddressOf plan.cmdSave.PerformClick, save:={"Special Sweeper", "T6 Sparky", "again"}).Single())
                        Assert.Equal({"Please provide both the Type and Name!"}, Drive(AddressOf plan.cmdSave.PerformClick, save:={"Tank", "", ""}))
+                       ' Save was cancelled there, so it handed back no list at all.
+                       cancelChoose()
 
                        For Each b In {plan.cmdBlueshirt, plan.cmdFind, plan.cmdViewStrWeak}
                            b.PerformClick()
@@ -200,6 +208,13 @@ Public Class PlanTeamTests
                    Dim expected = "Goldeen -> Qwilfish|Seaking -> Qwilfish|Magikarp -> Qwilfish|Chinchou -> Qwilfish|Lanturn -> Qwilfish|Luvdisc -> Qwilfish"
                    Assert.Equal(expected, Chain(plan, plan.cbMove1).Trim().Replace(vbCrLf, "|"))
                    Assert.Equal(expected, Chain(plan, plan.cbMove1, True).Trim().Replace(vbCrLf, "|"))
+                   plan.Close()
+                   ' Ivysaur sorts after Bulbasaur and is found by its "(from Bulbasaur)" ending.
+                   plan = PlanWith("Bulbasaur", "Solarbeam*", "Tackle", "Growl", "Vine Whip")
+                   Dim text = Chain(plan, plan.cbMove2)
+                   Assert.Contains("Chikorita -> Bulbasaur", text)
+                   Assert.DoesNotContain("Ivysaur", text)
+                   Assert.DoesNotContain("Venusaur", text)
                    plan.Close()
                End Sub)
     End Sub
