@@ -121,6 +121,8 @@ Module AccessDatabase
             Return dt
         Catch ex As Exception
             MsgBox(ex.Message)
+            ' Callers read the rows, so a failed select still gives the table.
+            Return dt
         Finally
             If readerSurvey IsNot Nothing Then
                 readerSurvey.Close()

@@ -490,6 +490,8 @@ Public Class AllInfo
         ' Re-queries the current rows by No and orders them on the clicked header's text. The
         ' header text must therefore match the table's column names.
         Dim sel As String = "Where [No] in ("
+        ' With no rows listed there is nothing to sort, and the list would never be closed.
+        If pokelist.Count = 0 Then Exit Sub
         For i As Integer = 0 To pokelist.Count - 1
             If i = pokelist.Count - 1 Then
                 sel &= tblPokemon.Rows(pokelist.Item(i)).Item("No") & ")"
@@ -506,6 +508,8 @@ Public Class AllInfo
         Dim data As ArrayList = GetSplitData("Pokemon,HP,Att,Def,Spd,Sp A,Sp D,Total,Type1,Type2,BreedingA,BreedingB,Exp")
         Dim tbl As DataTable
         Dim sel As String = "Where [No] in ("
+        ' With no rows listed there is nothing to sort, and the list would never be closed.
+        If pokelist.Count = 0 Then Exit Sub
         For i As Integer = 0 To pokelist.Count - 1
             If i = pokelist.Count - 1 Then
                 sel &= tblPokemon.Rows(pokelist.Item(i)).Item("No") & ")"

@@ -60,7 +60,6 @@ Public Class Analyzer
             'This gets the current row being displayed then loads the selected pokemon's moves into the listview
             Dim i As Integer = GetTheRow(selected)
             lvMoves.Items.Clear() : LoadListViewData(lvMoves, data, "Move1,Move2,Move3,Move4", i, i)
-            currentSelected = i
             'This deselects the other listview's selected item (if it is indeed selected) to prevent being 2 selected at once
             Try
                 ' SelectedItems(0) throws when the other list has nothing selected. The empty
@@ -68,6 +67,8 @@ Public Class Analyzer
                 lvSelected.SelectedItems(0).Selected = False
             Catch ex As Exception
             End Try
+            ' Set after the other list's handler has run for its deselection.
+            currentSelected = i
         Else : currentSelected = -1
         End If
     End Sub
@@ -95,12 +96,13 @@ Public Class Analyzer
             'This gets the current row being displayed then loads the selected pokemon's moves into the listview
             Dim i As Integer = GetTheRow(selected)
             lvMoves.Items.Clear() : LoadListViewData(lvMoves, data, "Move1,Move2,Move3,Move4", i, i)
-            currentSelected = i
             'This deselects the other listview's selected item (if it is indeed selected) to prevent being 2 selected at once
             Try
                 lvData.SelectedItems(0).Selected = False
             Catch ex As Exception
             End Try
+            ' Set after the other list's handler has run for its deselection.
+            currentSelected = i
         Else : currentSelected = -1
         End If
     End Sub

@@ -235,8 +235,8 @@ Public Class Berries
             ' Hyphens in the route become underscores to match the picture file names.
             RouteVal = RouteVal.Replace("-", "_")
 
-            ' Both images are loaded before either is assigned, so if one file fails, neither box
-            ' changes.
+            ' Both images are loaded before either is assigned, so if one file fails, both boxes are
+            ' emptied rather than keep another route's pictures.
             Try
                 Dim png1 As System.Drawing.Image = New Bitmap("Pics/Berries/rt" & RouteVal & ".png")
                 Dim png2 As System.Drawing.Image = New Bitmap("Pics/Berries/rt" & RouteVal & "-map.png")
@@ -244,7 +244,8 @@ Public Class Berries
                 picMap.Image = png2
 
             Catch ex As Exception
-
+                picLoc.Image = Nothing
+                picMap.Image = Nothing
             End Try
 
 
@@ -407,6 +408,7 @@ Public Class Berries
         tmrBerry.Stop()
         'show the form so we can get the berry information
         PlantBerries.ShowDialog()
+        PlantBerries.Dispose()
 
         lvBerry.Items.Clear()
         LoadBerryData()

@@ -107,6 +107,13 @@ Partial Public Class CatchRate
 
             End If
 
+            If CInt(txtCurrent.Text) > CInt(txtMax.Text) Then
+
+                MsgBox("The current HP cannot be more than the max HP!")
+                Exit Sub
+
+            End If
+
             If cbostatus.SelectedIndex = -1 Then
 
                 MsgBox("Please choose a status!")

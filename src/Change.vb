@@ -76,9 +76,10 @@ Partial Public Class Change
         ElseIf rbOther.Checked = True Then
             If lstMusic.SelectedIndex >= 0 Then
                 For i As Integer = 0 To tblFile.Rows.Count - 1
-                    ' The list shows file names only. The first stored path ending with that name
-                    ' wins, in table order.
-                    If tblFile.Rows(i).Item("File").EndsWith(lstMusic.SelectedItem) Then
+                    ' The list shows file names only, so the stored path with that file name is
+                    ' played.
+                    Dim stupid As Array = Split(tblFile.Rows(i).Item("File"), "\")
+                    If stupid(stupid.Length - 1) = lstMusic.SelectedItem Then
                         MusicURL = tblFile.Rows(i).Item("File")
                         Exit For
                     End If
@@ -156,9 +157,11 @@ Partial Public Class Change
             Environment.CurrentDirectory = path
             SetPath = thePath3
             For i = 0 To lstMusic.SelectedItems.Count - 1
-                ' The leading % removes every stored path ending in this name, whatever its
-                ' folder.
-                DeleteData("File", "Where [File] like '%" & Replace(CStr(lstMusic.SelectedItems(i)), "'", "''") & "'")
+                ' Removes the stored path whose file name is the one shown.
+                For Each row As DataRow In tblFile.Rows
+                    Dim stupid As Array = Split(row.Item("File"), "\")
+                    If stupid(stupid.Length - 1) = CStr(lstMusic.SelectedItems(i)) Then DeleteData("File", "Where [File] = '" & Replace(row.Item("File"), "'", "''") & "'")
+                Next
             Next i
         End If
         LoadTable(tblFile, thePath3, "File", "File", "Order By File")

@@ -663,6 +663,7 @@ Public Class Damage
             Dim i As Integer
             Dim endSearch As Integer = GetEndSearch(startSearch, GetPokemonNo(CStr(lstPokemon.SelectedItem))) 'Gets when the pokemon data last appears in the move lists
 
+            cbBelly.Checked = False
             cbBelly.Enabled = False
             For i = startSearch To endSearch
                 ' Belly Drum is detected before the AP filter, so the checkbox is enabled even if
@@ -733,7 +734,7 @@ Public Class Damage
         If lstPokemon.SelectedIndex >= 0 AndAlso lstOpponent.SelectedIndex >= 0 AndAlso cboMove.SelectedIndex >= 0 Then
             ' Enabling happens before the EV loop below, so an EV over 255 still disables
             ' Calculate afterwards.
-            If CDbl(txtAttack.Text) <= 31 And CDbl(txtSpecialA.Text) <= 31 And CDbl(txtHP.Text) <= 31 And CDbl(txtDefense.Text) <= 31 And CDbl(txtSpecialD.Text) <= 31 Then
+            If GetEVValue(txtAttack.Text) <= 31 And GetEVValue(txtSpecialA.Text) <= 31 And GetEVValue(txtHP.Text) <= 31 And GetEVValue(txtDefense.Text) <= 31 And GetEVValue(txtSpecialD.Text) <= 31 Then
                 cmdCalculate.Enabled = True
             End If
         End If

@@ -48,9 +48,9 @@ Public Class ExpChart
             ' 100000 / 79 = 1265.8 becomes 1266.
             EliteTime = txtDifference.Text / txtElite4.Text
             VRTime = txtDifference.Text / txtVR.Text
-            ' -1 marks an empty custom rate, so the custom result is left unchanged.
+            ' -1 marks an empty or zero custom rate, so the custom result is left unchanged.
             Custom = -1
-            If txtCust.Text <> "" Then
+            If GetEVValue(txtCust.Text) > 0 Then
                 Custom = txtDifference.Text / txtCust.Text
             End If
 

@@ -32,7 +32,7 @@ Public Class HiddenPower
             txtSpecialD.Text = moveList(4)
             txtSpeed.Text = moveList(5)
             ' Shows the result for the prefilled values at once.
-            cmdCalculate.PerformClick()
+            cmdCalculate_Click(cmdCalculate, EventArgs.Empty)
         End If
     End Sub
 

@@ -50,7 +50,7 @@ Module Main
         LoadTable(tblFile, AccessDatabase.thePath3, "File", "File", _
         "Order By File")
         LoadTable(tblAbilities, AccessDatabase.thePath4, "Abilities", "Ability,Description", _
-        "")
+        "Order By Ability")
         LoadTable(tblExpChart, AccessDatabase.thePath4, "ExperienceChart", "Lvl,600000,800000,1000000,1059860,1250000,1640000", _
         "")
         LoadTable(tblHMs, AccessDatabase.thePath4, "HMs", "No,Move,Location", _
@@ -58,7 +58,7 @@ Module Main
         LoadTable(tblHoldItems, AccessDatabase.thePath4, "HoldItems", "Item,Description,Location", _
         "")
         LoadTable(tblItems, AccessDatabase.thePath4, "Items", "Item,Description,RSLoc,FLLoc", _
-        "")
+        "Order By Item")
         LoadTable(tblMisc, AccessDatabase.thePath4, "Misc", "Index,Value", _
         "")
         LoadTable(tblMoves, AccessDatabase.thePath4, "Moves", "Move,Type,AP,Acc,PP,Info,ContestType,Jam,Appeal,ContestInfo", _

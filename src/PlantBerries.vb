@@ -28,14 +28,15 @@ Partial Public Class PlantBerries
             theText = theText.Replace("-", "_")
             Dim img2 As Image
             Dim img1 As Image
-            ' A missing picture is ignored and the previous pictures stay shown.
+            ' A missing picture empties both boxes rather than leave the previous route's shown.
             Try
                 img1 = New Bitmap("Pics/Berries/rt" & theText & ".png")
                 img2 = New Bitmap("Pics/Berries/rt" & theText & "-map.png")
                 picLoc.Image = img1
                 picMap.Image = img2
             Catch e1 As Exception
-
+                picLoc.Image = Nothing
+                picMap.Image = Nothing
             End Try
             cboLoc.Items.Clear()
             Dim i As Integer

@@ -5,7 +5,7 @@ CREATE TABLE PokeMoves (No INTEGER, Move TEXT, Level INTEGER, RGLevel INTEGER);
 CREATE TABLE TMs (No INTEGER, Move TEXT, Location TEXT);
 CREATE TABLE HMs (No INTEGER, Move TEXT, Location TEXT);
 CREATE TABLE Abilities (Ability TEXT, Description TEXT);
-CREATE TABLE Items (Item TEXT, Description TEXT, RSLoc TEXT, FLLoc TEXT);
+CREATE TABLE Items (Item TEXT COLLATE NOCASE, Description TEXT, RSLoc TEXT, FLLoc TEXT);
 CREATE TABLE HoldItems (Item TEXT, Description TEXT, Location TEXT);
 CREATE TABLE Personality (Trait TEXT, Att REAL, Def REAL, Spd REAL, [Sp A] REAL, [Sp D] REAL, Likes TEXT, Dislikes TEXT);
 CREATE TABLE StrWeakChart (Type TEXT, Normal INTEGER, Fire INTEGER, Water INTEGER, Electric INTEGER, Grass INTEGER, Ice INTEGER, Fighting INTEGER, Poison INTEGER, Ground INTEGER, Flying INTEGER, Psychic INTEGER, Bug INTEGER, Rock INTEGER, Ghost INTEGER, Dragon INTEGER, Dark INTEGER, Steel INTEGER);

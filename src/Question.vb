@@ -60,6 +60,7 @@ Public Class Question
             Next
         End With
         Me.Height = totalHeight
+        myHeight = totalHeight
     End Sub
 
     ''' <summary>

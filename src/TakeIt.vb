@@ -96,9 +96,10 @@ Partial Public Class TakeIt
         Return r
     End Function
     Private Sub DisplayQuestion()
-        ' Removes the previous question control before the next one is built. After question 10,
-        ' qnum is 11 and only DisplayEnd runs, so nothing new is added.
+        ' Removes and disposes the previous question control before the next one is built. After
+        ' question 10, qnum is 11 and only DisplayEnd runs, so nothing new is added.
         Me.Controls.Remove(currentQuestion)
+        If currentQuestion IsNot Nothing Then currentQuestion.Dispose()
         ' Questions 1 to 10 cycle through the five types twice. The answerN lists keep each type
         ' from reusing a row when it comes round again.
         Select Case qnum

@@ -213,7 +213,8 @@ Public Class TrackEVs
                 End If
             End If
         Next
-        Me.txtEVTotal.Text = EVSum
+        ' A clamped box has changed the sum, so it is read again.
+        Me.txtEVTotal.Text = GetAllEVs()
     End Sub
 
     Private Sub txtEVAtt_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtEVSpD.KeyPress, txtEVSpA.KeyPress, txtEVSpeed.KeyPress, txtEVHP.KeyPress, txtEVAtt.KeyPress, txtEVDef.KeyPress

@@ -152,6 +152,9 @@ Partial Public Class Trainers
             game = "FR/LG"
         End If
 
+        ' Clearing the list leaves no name selected.
+        If lstName.SelectedIndex = -1 Then Exit Sub
+
         For i = 0 To tblTrainers.Rows.Count - 1
             ' Names may be listed without their first 7 characters, so rows are matched by suffix.
             ' Every matching row overwrites txtPoke, so if several rows of this game end with the

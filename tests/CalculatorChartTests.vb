@@ -220,6 +220,9 @@ Public Class CalculatorChartTests
                    Assert.Equal("~100% Chance of Catching", f.Label2.Text)
                    f.cboBall.SelectedItem = "Timer Ball"
                    Assert.Equal({"Please specify the Turn #!"}, UI.Answer(AddressOf f.cmdCalc.PerformClick))
+                   ' More than the max HP is refused.
+                   f.txtCurrent.Text = "42"
+                   Assert.Equal({"The current HP cannot be more than the max HP!"}, UI.Answer(AddressOf f.cmdCalc.PerformClick))
                    f.Close()
                End Sub)
     End Sub
@@ -342,6 +345,10 @@ Public Class CalculatorChartTests
                    Assert.Equal("1249844", f.txtDifference.Text)
                    Assert.Equal("1 Hr(s) 57 Min(s)", f.txtelite4R.Text)
                    Assert.Equal("0 Hr(s) 20 Min(s)", f.txtcustr.Text)
+                   ' A rate of 0, or one begun with 0, is not used.
+                   f.txtCust.Text = "0"
+                   Assert.Equal("0 Hr(s) 20 Min(s)", f.txtcustr.Text)
+                   f.txtCust.Text = "1000"
                    Assert.False(f.cbExpEgg.Enabled)
                    f.cbLuckyEgg.Checked = False
                    f.cbTrade.Checked = False

@@ -100,6 +100,11 @@ Public Class MovesDamageSearchQuizTests
             Assert.False(f.cbBelly.Enabled)
             f.txtChooseName.Text = "Snorlax"
             Assert.True(f.cbBelly.Enabled)
+            ' A creature without Belly Drum clears the box as well as locking it.
+            f.cbBelly.Checked = True
+            f.txtChooseName.Text = "Bulbasaur"
+            Assert.False(f.cbBelly.Checked Or f.cbBelly.Enabled)
+            f.txtChooseName.Text = "Snorlax"
             Assert.DoesNotContain("Petal Dance", f.cboMove.Items.Cast(Of String))
             f.cboMove.SelectedItem = "Hidden Power"
             Assert.True(f.cboHP.Enabled)
@@ -258,6 +263,11 @@ Public Class MovesDamageSearchQuizTests
             Assert.False(f.cmdCalculate.Enabled)
             f.txtEVHP.Text = "255"
             Assert.True(f.cmdCalculate.Enabled)
+            ' An empty IV box counts as 0 while EVs are typed.
+            f.txtAttack.Text = ""
+            f.txtEVAtt.Text = "4"
+            Assert.True(f.cmdCalculate.Enabled)
+            f.txtAttack.Text = "31"
             ' Gyarados HP with 255 EVs: (95*2 + 31 + 63) * 50/100 + 50 + 10 = 202.
             Assert.Equal(202, Calc(f)(0))
             f.txtLevel.Text = ""
@@ -295,6 +305,11 @@ Public Class MovesDamageSearchQuizTests
             Dim plan = mainForm.MdiChildren.OfType(Of Plan)().Single()
             Assert.Equal("Moltres", plan.lstPokemon.SelectedItem)
             plan.Close()
+            ' Sorting a filter that matches nothing leaves the list empty.
+            f.cboType2.SelectedItem = "Ice"
+            Refresh(f)
+            Assert.Empty(UI.Answer(Sub() SortBy(f, 7)))
+            Assert.Equal(0, f.lvInfo.Items.Count)
             f.Close()
         End Sub)
     End Sub
@@ -399,6 +414,7 @@ Public Class MovesDamageSearchQuizTests
         Dim onTick = GetType(Timer).GetMethod("OnTick", BindingFlags.NonPublic Or BindingFlags.Instance)
         For q As Integer = 1 To 10
             Dim question = f.Controls.OfType(Of Question)().Single()
+            Assert.Equal(question.Height, question.GetHeight)
             Dim choices = question.Controls.OfType(Of RadioButton)().ToList()
             Assert.Equal(5, choices.Count)
             Assert.StartsWith(q & ". ", question.Controls.OfType(Of Label)().First().Text)

@@ -260,6 +260,10 @@ Public Class PlanTeamTests
 
                        yours.cmdTrack.PerformClick()
                        Dim evs = UI.Child(Of TrackEVs)()
+                       ' A box over 255 is set back to 255, and the total follows it.
+                       Assert.Equal({"No more than 255 EVs can be assigned to each stat!"}, Drive(Sub() evs.txtEVSpeed.Text = "300"))
+                       Assert.Equal({"255", "255"}, {evs.txtEVSpeed.Text, evs.txtEVTotal.Text})
+                       evs.txtEVSpeed.Text = "0"
                        evs.txtEVAtt.Text = "250" : evs.txtEVHP.Text = "200"
                        evs.lstPokemon.SelectedItem = "Machoke" : evs.cbBoth.Checked = True
                        Assert.Equal({"No more than 255 EVs can be assigned to each stat!"}, Drive(AddressOf evs.cmdAdd.PerformClick))
