@@ -29,19 +29,19 @@ Public Class Berries
         Dim Route, No, Berry As String
         Dim i As Integer
         Dim sprout, grow, bloom, complete As Integer
-        Dim timeleft, WaterOn, lastwater As String
+        Dim whenToWater, pickable, timeLeft As String
         Dim PlantedOn, LastWatered As Date
         Dim Diff As Integer
         Dim DiffTotal As Double
-        Dim dlast2 As Double
+        Dim wateredHours As Double
         'Here we will cycle through the table and get the data
         For i = 0 To tblMyBerries.Rows.Count - 1
             Route = tblMyBerries.Rows(i).Item("Route")
             No = tblMyBerries.Rows(i).Item("No")
             Berry = tblMyBerries.Rows(i).Item("Berry")
-            timeleft = ""
-            lastwater = ""
-            WaterOn = "No"
+            whenToWater = ""
+            timeLeft = ""
+            pickable = "No"
             PlantedOn = tblMyBerries.Rows(i).Item("Planted")
             ' Reset for each row so a missing value does not carry over the previous row's
             ' watering date.
@@ -57,83 +57,70 @@ Public Class Berries
             grow = GetNum(tblBerryInfo.Rows(GetRow(tblBerryInfo, "Berry", Berry)).Item("Grow"))
             bloom = GetNum(tblBerryInfo.Rows(GetRow(tblBerryInfo, "Berry", Berry)).Item("Bloom"))
             complete = GetNum(tblBerryInfo.Rows(GetRow(tblBerryInfo, "Berry", Berry)).Item("Complete"))
-            ' Ticks are 100-nanosecond units, so dividing by 10,000,000 gives seconds. DiffTotal
+            ' Ticks are 100-nanosecond units, so dividing by TicksPerSecond gives seconds. DiffTotal
             ' is then hours since planting, e.g. 5400 seconds gives 1.5 hours.
-            Diff = (Now.Ticks - PlantedOn.Ticks) / 10000000
+            Diff = (Now.Ticks - PlantedOn.Ticks) / TimeSpan.TicksPerSecond
             DiffTotal = Diff / 3600
             ' Hours from planting to the last watering. With no watering recorded, LastWatered
-            ' holds the default date (0 ticks), so dlast2 is negative and every stage counts as
+            ' holds the default date (0 ticks), so wateredHours is negative and every stage counts as
             ' not watered.
-            dlast2 = (LastWatered.Ticks - PlantedOn.Ticks) / 10000000 / 3600
+            wateredHours = (LastWatered.Ticks - PlantedOn.Ticks) / TimeSpan.TicksPerSecond / 3600
             ' Sprout, grow, bloom and complete are hour offsets from planting that mark where each
             ' stage ends. A stage counts as watered only if the last watering falls inside that
             ' same stage's window.
             If DiffTotal >= 0 And DiffTotal < sprout Then
-                If dlast2 >= 0 And dlast2 < sprout Then
+                If wateredHours >= 0 And wateredHours < sprout Then
                     'Sprout - Watered
-                    Dim d1 As Date
-                    d1 = PlantedOn
-                    d1 = DateAdd(DateInterval.Hour, sprout, d1)
+                    Dim stageEnd As Date = DateAdd(DateInterval.Hour, sprout, PlantedOn)
                     ' Countdown to the end of this stage, which is when watering is needed again.
-                    timeleft = CovertSecToHHMMSS((d1.Ticks - Now.Ticks) / 10000000)
-                    lastwater = "---"
+                    whenToWater = ConvertSecToHHMMSS((stageEnd.Ticks - Now.Ticks) / TimeSpan.TicksPerSecond)
+                    timeLeft = "---"
                 Else  'not watered
-                    Dim d2 As Date
-                    timeleft = "Now"
-                    d2 = DateAdd(DateInterval.Hour, sprout, PlantedOn)
+                    whenToWater = "Now"
+                    Dim stageEnd As Date = DateAdd(DateInterval.Hour, sprout, PlantedOn)
                     ' Not watered, so this column shows "Now" and the other shows how long is left
                     ' to water in this stage.
-                    lastwater = CovertSecToHHMMSS((d2.Ticks - Now.Ticks) / 10000000)
+                    timeLeft = ConvertSecToHHMMSS((stageEnd.Ticks - Now.Ticks) / TimeSpan.TicksPerSecond)
                 End If
 
             ElseIf DiffTotal >= sprout And DiffTotal < grow Then
-                If dlast2 >= sprout And dlast2 < grow Then
+                If wateredHours >= sprout And wateredHours < grow Then
                     'Grow - Watered
-                    Dim d3 As Date
-                    d3 = PlantedOn
-                    d3 = DateAdd(DateInterval.Hour, grow, d3)
-                    timeleft = CovertSecToHHMMSS((d3.Ticks - Now.Ticks) / 10000000)
-                    lastwater = "---"
+                    Dim stageEnd As Date = DateAdd(DateInterval.Hour, grow, PlantedOn)
+                    whenToWater = ConvertSecToHHMMSS((stageEnd.Ticks - Now.Ticks) / TimeSpan.TicksPerSecond)
+                    timeLeft = "---"
                 Else  'not watered
-                    Dim d4 As Date
-                    timeleft = "Now"
-                    d4 = DateAdd(DateInterval.Hour, grow, PlantedOn)
-                    lastwater = CovertSecToHHMMSS((d4.Ticks - Now.Ticks) / 10000000)
+                    whenToWater = "Now"
+                    Dim stageEnd As Date = DateAdd(DateInterval.Hour, grow, PlantedOn)
+                    timeLeft = ConvertSecToHHMMSS((stageEnd.Ticks - Now.Ticks) / TimeSpan.TicksPerSecond)
                 End If
             ElseIf DiffTotal >= grow And DiffTotal < bloom Then
-                If dlast2 >= grow And dlast2 < bloom Then
+                If wateredHours >= grow And wateredHours < bloom Then
                     'Bloom - Watered
-                    Dim d5 As Date
-                    d5 = PlantedOn
-                    d5 = DateAdd(DateInterval.Hour, bloom, d5)
-                    timeleft = CovertSecToHHMMSS((d5.Ticks - Now.Ticks) / 10000000)
-                    lastwater = "---"
+                    Dim stageEnd As Date = DateAdd(DateInterval.Hour, bloom, PlantedOn)
+                    whenToWater = ConvertSecToHHMMSS((stageEnd.Ticks - Now.Ticks) / TimeSpan.TicksPerSecond)
+                    timeLeft = "---"
                 Else  'not watered
-                    Dim d6 As Date
-                    timeleft = "Now"
-                    d6 = DateAdd(DateInterval.Hour, bloom, PlantedOn)
-                    lastwater = CovertSecToHHMMSS((d6.Ticks - Now.Ticks) / 10000000)
+                    whenToWater = "Now"
+                    Dim stageEnd As Date = DateAdd(DateInterval.Hour, bloom, PlantedOn)
+                    timeLeft = ConvertSecToHHMMSS((stageEnd.Ticks - Now.Ticks) / TimeSpan.TicksPerSecond)
                 End If
             ElseIf DiffTotal >= bloom And DiffTotal < complete Then
-                If dlast2 >= bloom And dlast2 < complete Then
+                If wateredHours >= bloom And wateredHours < complete Then
                     'Complete - Watered
-                    Dim d5, d6 As Date
-                    d5 = PlantedOn
-                    d5 = DateAdd(DateInterval.Hour, bloom, d5)
-                    timeleft = "Finished"
-                    d6 = DateAdd(DateInterval.Hour, complete, PlantedOn)
-                    lastwater = CovertSecToHHMMSS((d6.Ticks - Now.Ticks) / 10000000)
+                    whenToWater = "Finished"
+                    Dim stageEnd As Date = DateAdd(DateInterval.Hour, complete, PlantedOn)
+                    timeLeft = ConvertSecToHHMMSS((stageEnd.Ticks - Now.Ticks) / TimeSpan.TicksPerSecond)
                 Else  'not watered
-                    timeleft = "Now"
-                    Dim d6 As Date
-                    d6 = DateAdd(DateInterval.Hour, complete, PlantedOn)
-                    lastwater = CovertSecToHHMMSS((d6.Ticks - Now.Ticks) / 10000000)
+                    whenToWater = "Now"
+                    Dim stageEnd As Date = DateAdd(DateInterval.Hour, complete, PlantedOn)
+                    timeLeft = ConvertSecToHHMMSS((stageEnd.Ticks - Now.Ticks) / TimeSpan.TicksPerSecond)
                 End If
             Else
-                timeleft = "Finished"
-                lastwater = "---"
+                whenToWater = "Finished"
+                timeLeft = "---"
                 ' Only plantings past the complete offset can be picked.
-                WaterOn = "Yes"
+                pickable = "Yes"
             End If
 
             Dim row As DataRow = tblData.NewRow
@@ -142,9 +129,9 @@ Public Class Berries
             row(2) = Berry
             ' These texts ("Now", "---", "Finished", "Yes") are matched by the timer and selection
             ' handlers, so changing them here means changing them there too.
-            row(3) = timeleft
-            row(4) = lastwater
-            row(5) = WaterOn
+            row(3) = whenToWater
+            row(4) = timeLeft
+            row(5) = pickable
             tblData.Rows.Add(row)
         Next
 
@@ -166,7 +153,7 @@ Public Class Berries
     ''' The result splits on spaces into number, unit, number, unit, number, unit, which Sub1Sec
     ''' relies on. For example, 3725 gives "01 HH 02 MM 05 SS".
     ''' </summary>
-    Private Function CovertSecToHHMMSS(ByVal val As Integer) As String
+    Private Function ConvertSecToHHMMSS(ByVal val As Integer) As String
 
         Dim hh As Integer = Math.Floor(val / 3600)
         Dim mm As Integer = Math.Floor((val - (hh * 3600)) / 60)
@@ -187,7 +174,7 @@ Public Class Berries
         End If
         retstr = retstr & CStr(ss) & " SS"
 
-        CovertSecToHHMMSS = retstr
+        ConvertSecToHHMMSS = retstr
     End Function
 
     ''' <summary>
@@ -255,7 +242,7 @@ Public Class Berries
     End Sub
 
     ''' <summary>
-    ''' Expects the format from CovertSecToHHMMSS. For example, "01 HH 00 MM 00 SS" becomes "00 HH
+    ''' Expects the format from ConvertSecToHHMMSS. For example, "01 HH 00 MM 00 SS" becomes "00 HH
     ''' 59 MM 59 SS", and "00 HH 00 MM 00 SS" returns "".
     ''' </summary>
     Private Function Sub1Sec(ByVal val As String) As String
@@ -280,7 +267,7 @@ Public Class Berries
 
         End If
 
-        Return CovertSecToHHMMSS((valarr(0) * 3600) + (valarr(2) * 60) + valarr(4))
+        Return ConvertSecToHHMMSS((valarr(0) * 3600) + (valarr(2) * 60) + valarr(4))
     End Function
 
     ''' <summary>

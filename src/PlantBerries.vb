@@ -14,7 +14,7 @@ Partial Public Class PlantBerries
         LoadListData(lstBerry, tblBerryInfo, "Berry")
         LoadListData(lstRoute, tblBerryRoutes, "Route")
     End Sub
-    Private Sub txtChooseName_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtBerry.TextChanged
+    Private Sub txtBerry_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtBerry.TextChanged
         TypeFind(lstBerry, txtBerry.Text)
     End Sub
     Private Sub txtRoute_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtRoute.TextChanged
@@ -24,7 +24,7 @@ Partial Public Class PlantBerries
         If lstRoute.SelectedIndex <> -1 Then
             Dim RouteLen As Integer
             Dim theText As String = CStr(lstRoute.SelectedItem)
-            ' A route listed as 110-111 looks for rtl110_111.png and rt110_111-map.png.
+            ' A route listed as 110-111 looks for rt110_111.png and rt110_111-map.png.
             theText = theText.Replace("-", "_")
             Dim img2 As Image
             Dim img1 As Image
@@ -58,26 +58,26 @@ Partial Public Class PlantBerries
             For i = 1 To RouteLen
                 ' Plot numbers are compared as text, so a stored "No" only blocks a plot if it is
                 ' held as a string.
-                If Not alreadyPlanted.Contains(CStr(i) & "") Then cboLoc.Items.Add(i)
+                If Not alreadyPlanted.Contains(CStr(i)) Then cboLoc.Items.Add(i)
             Next
             If cboLoc.Items.Count > 0 Then
                 cboLoc.SelectedIndex = 0
             Else
-                MsgBox("You have already planted the maximum allowed!", 16)
+                MsgBox("You have already planted the maximum allowed!", MsgBoxStyle.Critical)
             End If
         End If
     End Sub
     Private Sub cmdPlant_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPlant.Click
         If lstBerry.SelectedIndex < 0 Then
-            MsgBox("Please select a berry to plant!", 16)
+            MsgBox("Please select a berry to plant!", MsgBoxStyle.Critical)
             Return
         End If
         If lstRoute.SelectedIndex < 0 Then
-            MsgBox("Please select a route to plant on!", 16)
+            MsgBox("Please select a route to plant on!", MsgBoxStyle.Critical)
             Return
         End If
         If cboLoc.SelectedIndex < 0 Then
-            MsgBox("You have already planted the maximum allowed!", 16)
+            MsgBox("You have already planted the maximum allowed!", MsgBoxStyle.Critical)
             Return
         End If
         Dim theInsert As New ArrayList
@@ -94,7 +94,7 @@ Partial Public Class PlantBerries
         End If
         SetPath = thePath5
         InsertData("MyBerries", theInsert)
-        MsgBox("Planted " & CStr(lstBerry.SelectedItem) & " on Route " & CStr(lstRoute.SelectedItem) & " at location " & CStr(cboLoc.SelectedItem) & ".", 64)
+        MsgBox("Planted " & CStr(lstBerry.SelectedItem) & " on Route " & CStr(lstRoute.SelectedItem) & " at location " & CStr(cboLoc.SelectedItem) & ".", MsgBoxStyle.Information)
         cbWater.Checked = False
         lstBerry.SelectedIndex = -1
         ' Clearing the route raises SelectedIndexChanged with -1, which that handler skips.
