@@ -69,8 +69,6 @@ Partial Public Class CatchRate
 
     Private Sub UpdateHP()
 
-        Dim HP As String = tblPokemon.Rows(lstPokemon.SelectedIndex).Item("HP")
-
         ' Example: base HP 45 at level 50 gives 105 * 50 / 100 + 60 = 112.5, floored to 112.
         txtMax.Text = Math.Floor((((tblPokemon.Rows(lstPokemon.SelectedIndex).Item("HP") * 2 + 15 + Math.Floor(0)) * txtLevel.Text) / 100) + 10 + txtLevel.Text)
 
@@ -125,7 +123,7 @@ Partial Public Class CatchRate
                 Dim MaxHP As Integer = CInt(txtMax.Text)
                 ' The table row is taken by list position, so the list must keep table order.
                 Dim a As Double = CDbl(tblPokemon.Rows(lstPokemon.SelectedIndex).Item("Rareness"))
-                Dim turn As Integer, Kick As Integer, f As Double, HPMod As Integer
+                Dim nestBonus As Integer, timerBonus As Integer, f As Double, HPMod As Integer
 
                 Select Case cboBall.SelectedItem
 
@@ -173,19 +171,19 @@ Partial Public Class CatchRate
                             ' The Integer assignment rounds before clamping to 1..3. Level 5 gives
                             ' 3.5, which rounds to 4 and clamps to 3; level 25 gives 2; level 35
                             ' gives 0.5, which rounds to 0 and clamps to 1.
-                            turn = (40 - CDbl(txtLevel.Text)) / 10
+                            nestBonus = (40 - CDbl(txtLevel.Text)) / 10
 
-                            If turn < 1 Then
+                            If nestBonus < 1 Then
 
-                                turn = 1
+                                nestBonus = 1
 
-                            ElseIf turn > 3 Then
+                            ElseIf nestBonus > 3 Then
 
-                                turn = 3
+                                nestBonus = 3
 
                             End If
 
-                            a = a * turn
+                            a = a * nestBonus
 
                         End If
 
@@ -208,19 +206,19 @@ Partial Public Class CatchRate
 
                             ' The text is added as a number. Turn 5 gives 1.5, which rounds to 2;
                             ' turn 25 gives 3.5, which rounds to 4. The result is clamped to 1..4.
-                            Kick = (txtTurn.Text + 10) / 10
+                            timerBonus = (txtTurn.Text + 10) / 10
 
-                            If Kick < 1 Then
+                            If timerBonus < 1 Then
 
-                                Kick = 1
+                                timerBonus = 1
 
-                            ElseIf Kick > 4 Then
+                            ElseIf timerBonus > 4 Then
 
-                                Kick = 4
+                                timerBonus = 4
 
                             End If
 
-                            a = a * Kick
+                            a = a * timerBonus
 
                         End If
 
@@ -269,7 +267,7 @@ Partial Public Class CatchRate
 
                 If HPMod > 255 Then
 
-                    Label2.Text = "~" & 100 & "% Chance of Catching"
+                    Label2.Text = "~100% Chance of Catching"
 
                 Else
 

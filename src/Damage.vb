@@ -40,7 +40,7 @@ Public Class Damage
 
     Private Sub cmdCalculate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCalculate.Click
         If CheckValid() Then
-            Dim D As Integer
+            Dim maxDamage As Integer
             Dim AttNum As Double
             Dim DefNum As Double
             Dim Att As Integer
@@ -49,7 +49,7 @@ Public Class Damage
             Dim Critical As Integer
             Dim dgItem As Double
             Dim dgEFF As Double
-            Dim dgDef As Integer
+            Dim minDamage As Integer
             Dim AP As Integer
             Dim STAB As Double
             Dim Fly As Integer
@@ -92,10 +92,10 @@ Public Class Damage
             SelfDestructExplosion = GetSelfDestructExplosion()
 
             'Min Damage
-            dgDef = CInt((Math.Min((2 * dgLevel / 5 + 2) * (Att * AttNum) * AP / (Def * DefNum) / 50, 997) + 2) * STAB * dgEFF * 0.8509803921568627 * dgItem * Weather * PursuitAttack * Dig * Fly * Minimize * Critical * Ability * Burn * Light * Reflect * Mud * Water * SelfDestructExplosion)
+            minDamage = CInt((Math.Min((2 * dgLevel / 5 + 2) * (Att * AttNum) * AP / (Def * DefNum) / 50, 997) + 2) * STAB * dgEFF * 0.8509803921568627 * dgItem * Weather * PursuitAttack * Dig * Fly * Minimize * Critical * Ability * Burn * Light * Reflect * Mud * Water * SelfDestructExplosion)
 
             'Max Damage
-            D = CInt((Math.Min((2 * dgLevel / 5 + 2) * (Att * AttNum) * AP / (Def * DefNum) / 50, 997) + 2) * STAB * dgEFF * 1 * dgItem * Weather * PursuitAttack * Dig * Fly * Minimize * Critical * Ability * Burn * Light * Reflect * Mud * Water * SelfDestructExplosion)
+            maxDamage = CInt((Math.Min((2 * dgLevel / 5 + 2) * (Att * AttNum) * AP / (Def * DefNum) / 50, 997) + 2) * STAB * dgEFF * 1 * dgItem * Weather * PursuitAttack * Dig * Fly * Minimize * Critical * Ability * Burn * Light * Reflect * Mud * Water * SelfDestructExplosion)
 
             'Opponent Hit Points
             HPtotal = Math.Floor((tblPokemon.Rows(lstOpponent.SelectedIndex)("HP") * 2 + txtHP.Text + Math.Floor(GetEVValue(txtEVHP.Text) / 4)) * txtLevel2.Text / 100) + 10 + txtLevel2.Text
@@ -111,8 +111,8 @@ Public Class Damage
             'Add a row to the table and place in the values
             tblRow = tbl.NewRow
             tblRow(0) = HPtotal
-            tblRow(1) = dgDef
-            tblRow(2) = D
+            tblRow(1) = minDamage
+            tblRow(2) = maxDamage
 
             tbl.Rows.Add(tblRow) 'Add the new row to the table
 
@@ -528,7 +528,7 @@ Public Class Damage
 
     Private Function GetAtt() As Integer
         Dim Att, EVAtt As Integer
-        Dim Mod1 As Double
+        Dim AttMod As Double
         Dim MoveT As String
 
         MoveT = GetMoveType()
@@ -536,15 +536,15 @@ Public Class Damage
             'Checks the user's personality
             EVAtt = GetEVValue(txtEVAtt.Text)
             If rbPos.Checked Then
-                Mod1 = 1.1
+                AttMod = 1.1
             ElseIf rbNeutral.Checked = True Then
-                Mod1 = 1
+                AttMod = 1
             Else
-                Mod1 = 0.9
+                AttMod = 0.9
             End If
 
             'Actual formula, with mod to muliply by personality, and floor is used to truncate
-            Att = CInt(Math.Floor(CDbl((Math.Floor((tblPokemon.Rows(lstPokemon.SelectedIndex)("Att") * 2 + txtAttack.Text + Math.Floor(EVAtt / 4)) * txtLevel.Text / 100) + 5) * Mod1)))
+            Att = CInt(Math.Floor(CDbl((Math.Floor((tblPokemon.Rows(lstPokemon.SelectedIndex)("Att") * 2 + txtAttack.Text + Math.Floor(EVAtt / 4)) * txtLevel.Text / 100) + 5) * AttMod)))
             'Check ability (Huge Power)
             If CheckAbility("Huge Power", lstPokemon.SelectedIndex) Then
                 If isPhysical(MoveT) Then
@@ -567,14 +567,14 @@ Public Class Damage
             'Same formula as attack, but with special attack instead
             EVAtt = GetEVValue(txtEVSpA.Text)
             If rbPos.Checked Then
-                Mod1 = 1.1
+                AttMod = 1.1
             ElseIf rbNeutral.Checked = True Then
-                Mod1 = 1
+                AttMod = 1
             Else
-                Mod1 = 0.9
+                AttMod = 0.9
             End If
 
-            Att = CInt(Math.Floor(CDbl((Math.Floor((tblPokemon.Rows(lstPokemon.SelectedIndex)("Sp A") * 2 + txtSpecialA.Text + Math.Floor(EVAtt / 4)) * txtLevel.Text / 100) + 5) * Mod1)))
+            Att = CInt(Math.Floor(CDbl((Math.Floor((tblPokemon.Rows(lstPokemon.SelectedIndex)("Sp A") * 2 + txtSpecialA.Text + Math.Floor(EVAtt / 4)) * txtLevel.Text / 100) + 5) * AttMod)))
 
             'Check hold item (LIGHTBALL)
             Select Case cboHold.SelectedItem

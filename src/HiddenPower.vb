@@ -42,20 +42,20 @@ Public Class HiddenPower
             Exit Sub
         Else
             Dim type, ap As Integer
-            Dim value1 As Integer = CDbl(txtHP.Text) Mod 2
-            Dim value2 As Integer = CDbl(txtAttack.Text) Mod 2
-            Dim value3 As Integer = CDbl(txtDefense.Text) Mod 2
-            Dim value6 As Integer = CDbl(txtSpecialA.Text) Mod 2
-            Dim value7 As Integer = CDbl(txtSpecialD.Text) Mod 2
-            Dim value8 As Integer = CDbl(txtSpeed.Text) Mod 2
-            Dim resultvalue1 As Integer = GetVal(value1, 0)
-            Dim resultvalue2 As Integer = GetVal(value2, 1)
-            Dim resultvalue3 As Integer = GetVal(value3, 2)
+            Dim hpLowBit As Integer = CDbl(txtHP.Text) Mod 2
+            Dim attackLowBit As Integer = CDbl(txtAttack.Text) Mod 2
+            Dim defenseLowBit As Integer = CDbl(txtDefense.Text) Mod 2
+            Dim specialALowBit As Integer = CDbl(txtSpecialA.Text) Mod 2
+            Dim specialDLowBit As Integer = CDbl(txtSpecialD.Text) Mod 2
+            Dim speedLowBit As Integer = CDbl(txtSpeed.Text) Mod 2
+            Dim resultvalue1 As Integer = GetVal(hpLowBit, 0)
+            Dim resultvalue2 As Integer = GetVal(attackLowBit, 1)
+            Dim resultvalue3 As Integer = GetVal(defenseLowBit, 2)
             ' Speed takes bit 3, ahead of Special Attack and Special Defense; changing this order
             ' changes the type.
-            Dim resultvalue4 As Integer = GetVal(value8, 3)
-            Dim resultvalue5 As Integer = GetVal(value6, 4)
-            Dim resultvalue6 As Integer = GetVal(value7, 5)
+            Dim resultvalue4 As Integer = GetVal(speedLowBit, 3)
+            Dim resultvalue5 As Integer = GetVal(specialALowBit, 4)
+            Dim resultvalue6 As Integer = GetVal(specialDLowBit, 5)
             ' Six bits give a sum of 0 to 63, scaled to a type index of 0 to 15: all odd IVs give
             ' 63*15/63 = 15 (Dark), all even give 0 (Fighting).
             type = Math.Floor(((resultvalue1 + resultvalue2 + resultvalue3 + resultvalue4 + resultvalue5 + resultvalue6) * 15) / 63)
@@ -163,21 +163,21 @@ Public Class HiddenPower
     End Sub
 
     Private Sub txtHP_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtAttack.TextChanged, txtDefense.TextChanged, txtHP.TextChanged, txtSpecialA.TextChanged, txtSpecialD.TextChanged, txtSpeed.TextChanged
-        Dim hpValue As Boolean
-        Dim attackValue As Boolean
-        Dim defenseValue As Boolean
-        Dim SpeedValue As Boolean
-        Dim SpecialAValue As Boolean
-        Dim SpecialDValue As Boolean
-        hpValue = GetEVValue(txtHP.Text) > 31
-        attackValue = GetEVValue(txtAttack.Text) > 31
-        defenseValue = GetEVValue(txtDefense.Text) > 31
-        SpeedValue = GetEVValue(txtSpeed.Text) > 31
-        SpecialAValue = GetEVValue(txtSpecialA.Text) > 31
-        SpecialDValue = GetEVValue(txtSpecialD.Text) > 31
+        Dim hpTooHigh As Boolean
+        Dim attackTooHigh As Boolean
+        Dim defenseTooHigh As Boolean
+        Dim speedTooHigh As Boolean
+        Dim specialATooHigh As Boolean
+        Dim specialDTooHigh As Boolean
+        hpTooHigh = GetEVValue(txtHP.Text) > 31
+        attackTooHigh = GetEVValue(txtAttack.Text) > 31
+        defenseTooHigh = GetEVValue(txtDefense.Text) > 31
+        speedTooHigh = GetEVValue(txtSpeed.Text) > 31
+        specialATooHigh = GetEVValue(txtSpecialA.Text) > 31
+        specialDTooHigh = GetEVValue(txtSpecialD.Text) > 31
         ' While any field is over 31, Calculate stays disabled and the message appears on every
         ' edit.
-        If hpValue Or attackValue Or defenseValue Or SpeedValue Or SpecialAValue Or SpecialDValue Then
+        If hpTooHigh Or attackTooHigh Or defenseTooHigh Or speedTooHigh Or specialATooHigh Or specialDTooHigh Then
             MsgBox("IV cannot be greater than 31!", MsgBoxStyle.Critical)
             cmdCalculate.Enabled = False
         Else

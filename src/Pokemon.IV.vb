@@ -1,7 +1,7 @@
 Public Class IV
     Inherits Pokemon2._0.BaseForm
-    Dim minavg As Integer = 0
-    Dim maxavg As Integer = 0
+    Dim minTotal As Integer = 0
+    Dim maxTotal As Integer = 0
     Dim count As Integer = 0
     Dim minHP, maxHP, minAtt, maxAtt, minDef, maxDef, minSpeed, maxSpeed, minSpA, maxSpA, minSpD, maxSpD, evhp, evatt, evdef, evspeed, evspa, evspd As Integer
 
@@ -50,8 +50,8 @@ Public Class IV
         Else
             ' GetVal adds to these on every call, so they must be reset or a second click would
             ' mix in the previous totals.
-            minavg = 0
-            maxavg = 0
+            minTotal = 0
+            maxTotal = 0
             count = 0
 
             SetEVs(evhp, evatt, evdef, evspeed, evspa, evspd)
@@ -98,9 +98,9 @@ Public Class IV
 
                 ' At level 100 only the minimum is shown, for the average as in GetVal.
                 If CDbl(txtLevel.Text) = 100 Then
-                    .Item("Avg") = Format(minavg / count, "#0.0")
+                    .Item("Avg") = Format(minTotal / count, "#0.0")
                 Else
-                    .Item("Avg") = Format(minavg / count, "#0.0") & " ~ " & Format(maxavg / count, "#0.0")
+                    .Item("Avg") = Format(minTotal / count, "#0.0") & " ~ " & Format(maxTotal / count, "#0.0")
                 End If
 
                 ' When every stat is invalid, count is 0 and 0/0 formats as "NaN", or "NaN ~ NaN"
@@ -129,8 +129,8 @@ Public Class IV
             Return "Invalid"
         End If
 
-        minavg = minavg + min
-        maxavg = maxavg + max
+        minTotal = minTotal + min
+        maxTotal = maxTotal + max
         count = count + 1
 
         If CDbl(txtLevel.Text) = 100 Then

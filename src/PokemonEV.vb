@@ -54,14 +54,14 @@ Public Class PokemonEV
         If (lstPokemon.SelectedIndex >= 0) Then
             cmdFind.Enabled = True
 
-            Dim replacements As System.Data.DataTable
+            Dim evTable As System.Data.DataTable
             ' Clear first so the list view always shows exactly one row, the current selection.
             lvStats.Items.Clear()
 
-            replacements = GetData()
+            evTable = GetData()
 
             '//loads data
-            LoadListViewData(lvStats, replacements, "Pokemon,HP,Att,Def,Sp A,Sp D,Spd", 0, 0)
+            LoadListViewData(lvStats, evTable, "Pokemon,HP,Att,Def,Sp A,Sp D,Spd", 0, 0)
         Else
             cmdFind.Enabled = False
         End If

@@ -33,13 +33,13 @@ Public Class SecretBaseAvatar
         If cboGender.SelectedIndex = 0 Then 'Male
             ' Example: ID 12345 gives 12345 Mod 256 = 57, then 57 Mod 5 = 2, so Rich Boy. A
             ' negative ID gives a negative remainder, no case matches, and the box is cleared.
-            Dim intRed As Integer = intTrainerID Mod 256 Mod 5
+            Dim intSecretBase As Integer = intTrainerID Mod 256 Mod 5
             ' Uses the whole ID, not the low byte: 12345 Mod 8 = 1, so Black Belt.
-            Dim intRed1 As Integer = intTrainerID Mod 8
+            Dim intUnionRoom As Integer = intTrainerID Mod 8
             Dim strSecretBase As String
             Dim strUnionRoom As String
 
-            Select Case intRed
+            Select Case intSecretBase
                 Case 0
                     strSecretBase = "Youngster"
                 Case 1
@@ -54,7 +54,7 @@ Public Class SecretBaseAvatar
 
             txtSecretBase.Text = strSecretBase
 
-            Select Case intRed1
+            Select Case intUnionRoom
                 Case 0
                     strUnionRoom = "Elite Trainer"
                 Case 1
@@ -75,12 +75,12 @@ Public Class SecretBaseAvatar
 
             txtUnionRoom.Text = strUnionRoom
         Else 'Female
-            Dim intRed As Integer = intTrainerID Mod 256 Mod 5
-            Dim intRed1 As Integer = intTrainerID Mod 8
+            Dim intSecretBase As Integer = intTrainerID Mod 256 Mod 5
+            Dim intUnionRoom As Integer = intTrainerID Mod 8
             Dim strSecretBase As String
             Dim strUnionRoom As String
 
-            Select Case intRed
+            Select Case intSecretBase
                 Case 0
                     strSecretBase = "Lass"
                 Case 1
@@ -95,7 +95,7 @@ Public Class SecretBaseAvatar
 
             txtSecretBase.Text = strSecretBase
 
-            Select Case intRed1
+            Select Case intUnionRoom
                 Case 0
                     strUnionRoom = "Elite Trainer"
                 Case 1

@@ -69,7 +69,7 @@ Partial Public Class SetIVs
 
                                     If Not txtSpecialD.Text = "" Then
 
-                                        Dim headers As New ArrayList
+                                        Dim headers As ArrayList
                                         Dim data As New ArrayList
 
                                         ' The column order here must match the order values are

@@ -181,8 +181,7 @@ Public Class TrackEVs
         Dim spd As Integer = Me.GetEVValue(Me.txtEVSpeed.Text)
         Dim spa As Integer = Me.GetEVValue(Me.txtEVSpA.Text)
         Dim spd2 As Integer = Me.GetEVValue(Me.txtEVSpD.Text)
-        Dim EVSum As Integer = hp + att + def + spd + spa + spd2
-        Return EVSum
+        Return hp + att + def + spd + spa + spd2
     End Function
 
     Private Sub txtEVHP_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtEVSpD.TextChanged, txtEVHP.TextChanged, txtEVDef.TextChanged, txtEVAtt.TextChanged, txtEVSpA.TextChanged, txtEVSpeed.TextChanged
@@ -241,7 +240,6 @@ Public Class TrackEVs
         spa = Me.GetEVValue(Me.txtEVSpA.Text)
         spd2 = Me.GetEVValue(Me.txtEVSpD.Text)
         ColumnArray2 = New System.Collections.ArrayList
-        ColumnArray1 = New System.Collections.ArrayList
 
         ' Column order must match the order of the values added to ColumnArray2. The bracketed
         ' names contain spaces.
@@ -268,9 +266,9 @@ Public Class TrackEVs
     Private Sub TrackEVs_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
         ' Any close, including the window's close box, returns to the detail view for the same row
         ' num.
-        Dim EVF As New YourPokemon
-        EVF.SetPokemonNo = num
-        mainForm.NewForm(EVF)
+        Dim pokemonForm As New YourPokemon
+        pokemonForm.SetPokemonNo = num
+        mainForm.NewForm(pokemonForm)
     End Sub
 
 #End Region

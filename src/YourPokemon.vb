@@ -110,9 +110,9 @@ Partial Public Class YourPokemon
         Dim evspd As Integer
         Dim evspaa As Integer
         Dim evspad As Integer
-        Dim xxId As Integer
-        Dim xxId2 As Integer
-        Dim xxLevel As Integer
+        Dim pokemonRow As Integer
+        Dim personalityRow As Integer
+        Dim level As Integer
         Dim selected As New ListView.SelectedListViewItemCollection(lvData)
 
         ' Store EVs
@@ -125,42 +125,42 @@ Partial Public Class YourPokemon
 
         ' The species row is found by the name in column 0, and the nature row by the text in
         ' column 4 (Personality).
-        xxId = GetRow(tblPokemon, "Pokemon", selected(0).SubItems(0).Text)
+        pokemonRow = GetRow(tblPokemon, "Pokemon", selected(0).SubItems(0).Text)
 
-        xxLevel = CInt(tblMyPokemon.Rows(currentSelected)("Level"))
+        level = CInt(tblMyPokemon.Rows(currentSelected)("Level"))
 
         ' Get the row for the personality
-        xxId2 = GetRow(tblPersonality, "Trait", selected(0).SubItems(4).Text)
+        personalityRow = GetRow(tblPersonality, "Trait", selected(0).SubItems(4).Text)
 
         ' Each point of EV counts as floor(EV/4), so 252 adds 63. HP = (2*base + IV + EV/4) *
         ' level / 100 + 10 + level. Example: base 45, IV 31, EV 252, level 50 gives 184 * 50 / 100
         ' + 60 = 152. Each division is floored, as in the game.
-        newhp = CInt(Floor((((((tblPokemon.Rows(xxId)("HP") * 2) + tblMyPokemon.Rows(currentSelected)("HP")) _
-                + (Floor(evhp / 4))) * xxLevel) / 100)) + 10 + xxLevel)
+        newhp = CInt(Floor((((((tblPokemon.Rows(pokemonRow)("HP") * 2) + tblMyPokemon.Rows(currentSelected)("HP")) _
+                + (Floor(evhp / 4))) * level) / 100)) + 10 + level)
         ' Calculate Attack
-        att = CInt(Floor(CDbl((Floor((((tblPokemon.Rows(xxId)("Att") * 2) + tblMyPokemon.Rows(currentSelected)("Att")) _
-                + (Floor(evatt / 4))) * xxLevel / 100) + 5) * _
-        tblPersonality.Rows(xxId2)("Att"))))
+        att = CInt(Floor(CDbl((Floor((((tblPokemon.Rows(pokemonRow)("Att") * 2) + tblMyPokemon.Rows(currentSelected)("Att")) _
+                + (Floor(evatt / 4))) * level / 100) + 5) * _
+        tblPersonality.Rows(personalityRow)("Att"))))
 
         ' Calculate Defense
-        def = CInt(Floor(CDbl((Floor((((tblPokemon.Rows(xxId)("Def") * 2) + tblMyPokemon.Rows(currentSelected)("Def")) _
-                + (Floor(evdef / 4))) * xxLevel / 100) + 5) * _
-        tblPersonality.Rows(xxId2)("Def"))))
+        def = CInt(Floor(CDbl((Floor((((tblPokemon.Rows(pokemonRow)("Def") * 2) + tblMyPokemon.Rows(currentSelected)("Def")) _
+                + (Floor(evdef / 4))) * level / 100) + 5) * _
+        tblPersonality.Rows(personalityRow)("Def"))))
 
         ' Calculate Speed
-        spd = CInt(Floor(CDbl((Floor((((tblPokemon.Rows(xxId)("Spd") * 2) + tblMyPokemon.Rows(currentSelected)("Spd")) _
-                + (Floor(evspd / 4))) * xxLevel / 100) + 5) * _
-        tblPersonality.Rows(xxId2)("Spd"))))
+        spd = CInt(Floor(CDbl((Floor((((tblPokemon.Rows(pokemonRow)("Spd") * 2) + tblMyPokemon.Rows(currentSelected)("Spd")) _
+                + (Floor(evspd / 4))) * level / 100) + 5) * _
+        tblPersonality.Rows(personalityRow)("Spd"))))
 
         ' Calculate Special Attack
-        spaa = CInt(Floor(CDbl((Floor((((tblPokemon.Rows(xxId)("Sp A") * 2) + tblMyPokemon.Rows(currentSelected)("Sp A")) _
-                + (Floor(evspaa / 4))) * xxLevel / 100) + 5) * _
-        tblPersonality.Rows(xxId2)("Sp A"))))
+        spaa = CInt(Floor(CDbl((Floor((((tblPokemon.Rows(pokemonRow)("Sp A") * 2) + tblMyPokemon.Rows(currentSelected)("Sp A")) _
+                + (Floor(evspaa / 4))) * level / 100) + 5) * _
+        tblPersonality.Rows(personalityRow)("Sp A"))))
 
         ' Calculate Special Defense
-        spad = CInt(Floor(CDbl((Floor((((tblPokemon.Rows(xxId)("Sp D") * 2) + tblMyPokemon.Rows(currentSelected)("Sp D")) _
-                + (Floor(evspad / 4))) * xxLevel / 100) + 5) * _
-        tblPersonality.Rows(xxId2)("Sp D"))))
+        spad = CInt(Floor(CDbl((Floor((((tblPokemon.Rows(pokemonRow)("Sp D") * 2) + tblMyPokemon.Rows(currentSelected)("Sp D")) _
+                + (Floor(evspad / 4))) * level / 100) + 5) * _
+        tblPersonality.Rows(personalityRow)("Sp D"))))
 
         'remove old values
         lvStats.Items.Clear()
@@ -221,21 +221,21 @@ Partial Public Class YourPokemon
     End Sub
 
     Private Sub cmdSetIV_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSetIV.Click
-        Dim ivs As New SetIVs
-        ivs.SetPokemonNo = currentSelected
-        mainForm.NewForm(ivs)
-        ivs.MdiParent = mainForm
-        ivs.Show()
+        Dim frmSetIVs As New SetIVs
+        frmSetIVs.SetPokemonNo = currentSelected
+        mainForm.NewForm(frmSetIVs)
+        frmSetIVs.MdiParent = mainForm
+        frmSetIVs.Show()
         mainForm.miPokemon.Enabled = False
         Me.Close()
     End Sub
 
     Private Sub cmdTrack_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdTrack.Click
-        Dim evs As New TrackEVs
-        evs.SetPokemonNo = currentSelected
-        mainForm.NewForm(evs)
-        evs.MdiParent = mainForm
-        evs.Show()
+        Dim frmTrackEVs As New TrackEVs
+        frmTrackEVs.SetPokemonNo = currentSelected
+        mainForm.NewForm(frmTrackEVs)
+        frmTrackEVs.MdiParent = mainForm
+        frmTrackEVs.Show()
         mainForm.miPokemon.Enabled = False
         Me.Close()
     End Sub
