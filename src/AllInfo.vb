@@ -206,21 +206,21 @@ Public Class AllInfo
                 SetAbility(pokelist.Item(i), result)
 
                 For n As Integer = 0 To result.Count - 1
-                    Dim stn As String = result.GetKey(n)
-                    Dim num As Integer = result.Item(stn)
-                    Dim min As Integer
-                    Dim max As Integer
+                    Dim typeName As String = result.GetKey(n)
+                    Dim score As Integer = result.Item(typeName)
+                    Dim fromScore As Integer
+                    Dim toScore As Integer
 
-                    min = GetMinPokeType()
-                    max = GetMaxPokeType()
+                    fromScore = GetFromScore()
+                    toScore = GetToScore()
 
-                    If lstStrong.CheckedItems.Contains(stn) Then
+                    If lstStrong.CheckedItems.Contains(typeName) Then
                         ' A row is kept only when every checked type scores between the To value
                         ' and the From value, inclusive; one failing type removes the row and
                         ' stops its scan. Example: From "2x Strong" (-1) and To "Immune" (-20)
                         ' keep scores -20 through -1. If the From choice sits below the To choice,
                         ' every row is removed.
-                        If Not (num <= min And num >= max) Then
+                        If Not (score <= fromScore And score >= toScore) Then
                             pokelist.RemoveAt(i)
                             Exit For
                         End If
@@ -234,34 +234,34 @@ Public Class AllInfo
     ''' same label the To value is at or below the From value. So choosing the same label on both
     ''' sides still leaves a band, e.g. "4x+ Strong" keeps -3 to -2.
     ''' </summary>
-    Private Function GetMaxPokeType() As Integer
+    Private Function GetToScore() As Integer
         If rbto4weak.Checked Then
-            GetMaxPokeType = 2
+            GetToScore = 2
         ElseIf rbto2weak.Checked Then
-            GetMaxPokeType = 1
+            GetToScore = 1
         ElseIf rbtonml.Checked Then
-            GetMaxPokeType = 0
+            GetToScore = 0
         ElseIf rbto2str.Checked Then
-            GetMaxPokeType = -1
+            GetToScore = -1
         ElseIf rbto4str.Checked Then
-            GetMaxPokeType = -3
+            GetToScore = -3
         ElseIf rbtoimm.Checked Then
-            GetMaxPokeType = -20
+            GetToScore = -20
         End If
     End Function
-    Private Function GetMinPokeType() As Integer
+    Private Function GetFromScore() As Integer
         If rbfr4weak.Checked Then
-            GetMinPokeType = 2
+            GetFromScore = 2
         ElseIf rbfr2weak.Checked Then
-            GetMinPokeType = 1
+            GetFromScore = 1
         ElseIf rbfrnml.Checked Then
-            GetMinPokeType = 0
+            GetFromScore = 0
         ElseIf rbfr2str.Checked Then
-            GetMinPokeType = -1
+            GetFromScore = -1
         ElseIf rbfr4str.Checked Then
-            GetMinPokeType = -2
+            GetFromScore = -2
         ElseIf rbfrimm.Checked Then
-            GetMinPokeType = -5
+            GetFromScore = -5
         End If
     End Function
     Private Sub RemoveBelowMinStats()
@@ -443,8 +443,7 @@ Public Class AllInfo
     Private Sub RemoveNonSelectedPokemon()
         If lstPokemonSelected.Items.Count > 0 Then
             For i As Integer = 0 To lstPokemonSelected.Items.Count - 1
-                Dim number As Integer = GetRow(tblPokemon, "Pokemon", lstPokemonSelected.Items(i))
-                pokelist.Add(number)
+                pokelist.Add(GetRow(tblPokemon, "Pokemon", lstPokemonSelected.Items(i)))
             Next
         Else
             LoadAllPoke()

@@ -159,9 +159,9 @@ Public Class Analyzer
             ' refilled.
             For i = 0 To Controls.Count - 1 : If TypeOf (Controls(i)) Is ListBox Then DirectCast(Controls(i), ListBox).Items.Clear()
             Next i 'Clears all the listboxes
-            ' Score buckets: -3 is 8x Strong, -2 is 4x Strong, -1 (we2) is 2x Strong, 0 is Normal,
+            ' Score buckets: -3 is 8x Strong, -2 is 4x Strong, -1 (e2) is 2x Strong, 0 is Normal,
             ' 1 (x2) is 2x Weak, 2 (x4) is 4x Weak. Any other value is treated as immune.
-            Dim x4, x2, we2, imm, norm, e4, e8 As New ArrayList 'used for the effectivenesses (x4 = 4x weak (to ours) e8 = 8x effective (ours to theirs))
+            Dim x4, x2, e2, imm, norm, e4, e8 As New ArrayList 'used for the effectivenesses (x4 = 4x weak (to ours) e8 = 8x effective (ours to theirs))
             'This goes through each pokemon and gathers up types/weaknesses/etc, comparing them to all the other types so then making the listboxes
             For i = 0 To lvSelected.Items.Count - 1
                 Dim pName As String = lvSelected.Items(i).SubItems(0).Text 'Pokemon name
@@ -182,7 +182,7 @@ Public Class Analyzer
                     ElseIf value = -2 Then
                         e4.Add(OurPokeInfo.GetKey(ii))
                     ElseIf value = -1 Then
-                        we2.Add(OurPokeInfo.GetKey(ii))
+                        e2.Add(OurPokeInfo.GetKey(ii))
                     ElseIf value = 0 Then
                         norm.Add(OurPokeInfo.GetKey(ii))
                     ElseIf value = 1 Then
@@ -193,24 +193,24 @@ Public Class Analyzer
                     End If
                 Next
                 'These lines get the moves and moves types of that pokemon
-                Dim ti As Integer = GetTheRow(pName, type, name)
-                msg = msg & ConstructMessage(ti)
+                Dim myRow As Integer = GetTheRow(pName, type, name)
+                msg = msg & ConstructMessage(myRow)
                 ' Moves are read from tblMyPokemon, which keeps plain "Hidden Power". That exact
                 ' name is what GetMoveType needs to substitute HPType; data holds the suffixed
                 ' form.
-                Dim m1 As String = tblMyPokemon.Rows(ti)("Move1") : Dim m2 As String = tblMyPokemon.Rows(ti)("Move2")
-                Dim m3 As String = tblMyPokemon.Rows(ti)("Move3") : Dim m4 As String = tblMyPokemon.Rows(ti)("Move4")
+                Dim m1 As String = tblMyPokemon.Rows(myRow)("Move1") : Dim m2 As String = tblMyPokemon.Rows(myRow)("Move2")
+                Dim m3 As String = tblMyPokemon.Rows(myRow)("Move3") : Dim m4 As String = tblMyPokemon.Rows(myRow)("Move4")
                 ' Marker characters are stripped before the names are looked up in tblMoves.
-                Dim validMoves As ArrayList = GetValidMoves(ValidateMove(m1), ValidateMove(m2), ValidateMove(m3), ValidateMove(m4), ti)
+                Dim validMoves As ArrayList = GetValidMoves(ValidateMove(m1), ValidateMove(m2), ValidateMove(m3), ValidateMove(m4), myRow)
                 ' These boxes sit under "Do not include:", so a checked box leaves the section
                 ' out.
-                If Not cbMove.Checked Then msg = msg & GetAnalysis(validMoves, ti)
-                If Not cbEffect.Checked Then msg = msg & GetAllEff(validMoves, ti)
+                If Not cbMove.Checked Then msg = msg & GetAnalysis(validMoves, myRow)
+                If Not cbEffect.Checked Then msg = msg & GetAllEff(validMoves, myRow)
                 msg = msg & vbCrLf & vbCrLf
             Next i
-            ' we2 fills the 2x Strong box and x2 fills the 2x Weak box; keep this pairing in step
+            ' e2 fills the 2x Strong box and x2 fills the 2x Weak box; keep this pairing in step
             ' with the score mapping above.
-            SetBoxes(x4, lst4xW) : SetBoxes(x2, lst2xW) : SetBoxes(norm, lstNormal) : SetBoxes(we2, lst2xS) 'Sets up the listboxes
+            SetBoxes(x4, lst4xW) : SetBoxes(x2, lst2xW) : SetBoxes(norm, lstNormal) : SetBoxes(e2, lst2xS) 'Sets up the listboxes
             SetBoxes(e4, lst4xS) : SetBoxes(e8, lst8xS) : SetBoxes(imm, lstImmune)
             txtAnalysis.Text = msg
         Else : MsgBox("You must select at least one Pokemon in order to analyze!", MsgBoxStyle.OKOnly + MsgBoxStyle.Critical)
@@ -240,7 +240,6 @@ Public Class Analyzer
         Dim r As String = ""
         'Loop for moves moves
         For i = 0 To moves.Count - 1
-            Dim m As String = moves(i)
             Dim all As New ArrayList
             ' This builds the union of what every other move is effective against, excluding the
             ' move being checked.
@@ -270,15 +269,15 @@ Public Class Analyzer
         ' With one valid move or none, there are no other moves to compare against and no remark
         ' is made.
         If vs.Count = 0 Then Return ""
-        Dim count As Integer : Dim al As New ArrayList : Dim s As String = ""
+        Dim count As Integer : Dim uncovered As New ArrayList : Dim s As String = ""
         For i = 0 To check.Count - 1
-            If Not vs.Contains(check(i)) Then count = count + 1 : al.Add(check(i))
+            If Not vs.Contains(check(i)) Then count = count + 1 : uncovered.Add(check(i))
         Next i
         ' Example: this move hits Ground and Fire, and the other 3 moves cover Ground, Water, Fire
         ' and Electric. Count is 0, so the text reads "The 3 other attack move(s) already
         ' cover...".
         If count = 0 Then Return "The " & movecount - 1 & " other attack move(s) already cover the same non-dual type(s)."
-        If count = 1 Then Return "The " & movecount - 1 & " other attack move(s) cover the same non-dual type(s) except " & al(0) & "."
+        If count = 1 Then Return "The " & movecount - 1 & " other attack move(s) cover the same non-dual type(s) except " & uncovered(0) & "."
         ' Two or more types that no other move covers produce no remark.
         Return ""
     End Function

@@ -23,10 +23,9 @@ Public Class FindChain
         txtChain.Text = ""
         Dim count As Integer
         For count = valid.Count - 1 To 0 Step -1
-            Dim moveSearch As New ArrayList
-            Dim count2 As Integer
+            Dim lastRow As Integer
             Dim x As Integer = GetStartSearch(valid(count))
-            count2 = GetEndSearch(x, valid(count))
+            lastRow = GetEndSearch(x, valid(count))
 
             Dim tempList As New ArrayList
 
@@ -34,7 +33,7 @@ Public Class FindChain
                 tempList.Add(moveList(i))
             Next
 
-            For x = x To count2
+            For x = x To lastRow
                 If tempList.Contains(tblPokeMoves.Rows(x).Item("Move")) Then
                     If tblPokeMoves.Rows(x).Item("Level") > 0 OrElse tblPokeMoves.Rows(x).Item("RGLevel") > 0 Then
                         tempList.Remove(tblPokeMoves.Rows(x).Item("Move"))
@@ -80,16 +79,16 @@ Public Class FindChain
 
         ' Runs backwards so RemoveAt does not shift entries not yet visited.
         For count = valid.Count - 1 To 0 Step -1
-            Dim count2 As Integer
+            Dim lastRow As Integer
             Dim x As Integer = GetStartSearch(valid(count))
-            count2 = GetEndSearch(x, valid(count))
+            lastRow = GetEndSearch(x, valid(count))
 
             Dim learn As Integer = 0
-            For calc As Integer = x To count2
-                If tblPokeMoves.Rows(calc).Item("Move") = move Then
+            For row As Integer = x To lastRow
+                If tblPokeMoves.Rows(row).Item("Move") = move Then
                     ' Here a Level or RGLevel of zero also counts, unlike the above-zero test used
                     ' elsewhere.
-                    If tblPokeMoves.Rows(calc).Item("Level") >= 0 OrElse tblPokeMoves.Rows(calc).Item("RGLevel") >= 0 Then
+                    If tblPokeMoves.Rows(row).Item("Level") >= 0 OrElse tblPokeMoves.Rows(row).Item("RGLevel") >= 0 Then
                         learn += 1
                         Exit For
                     End If
@@ -126,7 +125,7 @@ Public Class FindChain
         For count As Integer = valid.Count - 1 To 0 Step -1
             Dim tempList As New ArrayList
             Dim count3 As Integer
-            Dim count2 As Integer
+            Dim lastRow As Integer
 
             ' tempList is a fresh copy of moveList for each candidate. Each matched move is
             ' removed, so a move listed twice in tblPokeMoves counts once, and learn equals
@@ -136,10 +135,10 @@ Public Class FindChain
             Next
 
             Dim x As Integer = GetStartSearch(valid(count))
-            count2 = GetEndSearch(x, valid(count))
+            lastRow = GetEndSearch(x, valid(count))
 
             Dim learn As Integer = 0
-            For count3 = x To count2
+            For count3 = x To lastRow
                 If tempList.Contains(tblPokeMoves.Rows(count3).Item("Move")) Then
                     ' Accepts a Level or RGLevel down to -2, wider than the above-zero test used
                     ' for direct partners.
@@ -214,10 +213,8 @@ Public Class FindChain
         Return valid
     End Function
     Private Function RemoveEvolution(ByVal pokeint As Integer, ByVal valid As ArrayList) As ArrayList
-        Dim evol As String = ""
-        Dim str As String = ""
         Dim x As Integer = 0
-        evol = tblPokemon.Rows(pokeint).Item("Evolution")
+        Dim evol As String = tblPokemon.Rows(pokeint).Item("Evolution")
 
         ' These families are removed by fixed numbers (national, as text like valid's entries).
         ' Every other creature is handled by parsing its Evolution text.
@@ -339,10 +336,10 @@ Public Class FindChain
             Next
 
             Dim x As Integer = GetStartSearch(valid(count))
-            Dim count3 As Integer = GetEndSearch(x, valid(count))
+            Dim lastRow As Integer = GetEndSearch(x, valid(count))
 
             Dim learn As Integer = 0
-            For count2 = x To count3
+            For count2 = x To lastRow
                 If tempArray.Contains(tblPokeMoves.Rows(count2).Item("Move")) Then
                     If tblPokeMoves.Rows(count2).Item("Level") > 0 OrElse tblPokeMoves.Rows(count2).Item("RGLevel") > 0 Then
                         tempArray.Remove(tblPokeMoves.Rows(count2).Item("Move"))

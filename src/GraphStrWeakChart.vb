@@ -14,11 +14,11 @@ Partial Public Class GraphStrWeakChart
         LoadData()
     End Sub
     Private Sub LoadData()
-        Dim strWeak As ArrayList = GetSplitData("Type,Bug,Dark,Dragon,Electric,Fighting,Fire,Flying,Ghost,Grass,Ground,Ice,Normal,Poison,Psychic,Rock,Steel,Water")
+        Dim columnNames As ArrayList = GetSplitData("Type,Bug,Dark,Dragon,Electric,Fighting,Fire,Flying,Ghost,Grass,Ground,Ice,Normal,Poison,Psychic,Rock,Steel,Water")
         Dim tbl As New DataTable
         Dim i, j As Integer
-        For i = 0 To strWeak.Count - 1
-            tbl.Columns.Add(strWeak.Item(i))
+        For i = 0 To columnNames.Count - 1
+            tbl.Columns.Add(columnNames.Item(i))
         Next i
         Dim newRow As datarow
         ' Copies by column name, so tblStrWeakChart must contain every one of these columns.

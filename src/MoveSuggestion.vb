@@ -103,21 +103,21 @@ Public Class MoveSuggestion
     End Sub
 
     Private Sub DisplayResults()
-        Dim locate As Integer
+        Dim moveRow As Integer
 
         For i As Integer = 0 To resultMoves.Count - 1
-            locate = GetRow(tblMoves, "Move", resultMoves(i))
+            moveRow = GetRow(tblMoves, "Move", resultMoves(i))
 
             ' The last entry gets no trailing newline, so the reminder always follows exactly two
             ' blank-line breaks.
             If i = resultMoves.Count - 1 Then
-                msg &= resultMoves(i) & " (" & tblMoves.Rows(locate)("Type") & ")   "
+                msg &= resultMoves(i) & " (" & tblMoves.Rows(moveRow)("Type") & ")   "
                 ' Indexes 0 to 2 are the three sweeper items in designer order, so power is shown
                 ' only for attack roles. Reordering the items would break this.
-                If cboSelect.SelectedIndex <= 2 Then msg &= tblMoves.Rows(locate)("AP") & " AP"
+                If cboSelect.SelectedIndex <= 2 Then msg &= tblMoves.Rows(moveRow)("AP") & " AP"
             Else
-                msg &= resultMoves(i) & " (" & tblMoves.Rows(locate)("Type") & ")   "
-                If cboSelect.SelectedIndex <= 2 Then msg &= tblMoves.Rows(locate)("AP") & " AP"
+                msg &= resultMoves(i) & " (" & tblMoves.Rows(moveRow)("Type") & ")   "
+                If cboSelect.SelectedIndex <= 2 Then msg &= tblMoves.Rows(moveRow)("AP") & " AP"
                 msg &= vbNewLine
             End If
         Next

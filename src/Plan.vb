@@ -104,45 +104,45 @@ Partial Public Class Plan
         lvStats.Items.Clear()
     End Sub
     Private Sub FillPersonality()
-        Dim type As String
+        Dim entry As String
         cboPersonality.Items.Clear()
         ' Because the list is sorted, index 0 is the alphabetically first entry, not the first
         ' table row.
         cboPersonality.Sorted = True
         For I As Integer = 0 To tblPersonality.Rows.Count - 1
-            type = ""
+            entry = ""
             ' A multiplier above 1 is marked (+), below 1 (-), and exactly 1 adds nothing. For
             ' example Att 1.1 and Def 0.9 give "Att (+) Def (-) -> " followed by the trait.
             If tblPersonality.Rows(I).Item("Att") > 1 Then
-                type &= "Att (+) "
+                entry &= "Att (+) "
             ElseIf tblPersonality.Rows(I).Item("Att") < 1 Then
-                type &= "Att (-) "
+                entry &= "Att (-) "
             End If
             If tblPersonality.Rows(I).Item("Def") > 1 Then
-                type &= "Def (+) "
+                entry &= "Def (+) "
             ElseIf tblPersonality.Rows(I).Item("Def") < 1 Then
-                type &= "Def (-) "
+                entry &= "Def (-) "
             End If
             If tblPersonality.Rows(I).Item("Sp A") > 1 Then
-                type &= "Sp Att (+) "
+                entry &= "Sp Att (+) "
             ElseIf tblPersonality.Rows(I).Item("Sp A") < 1 Then
-                type &= "Sp Att (-) "
+                entry &= "Sp Att (-) "
             End If
             If tblPersonality.Rows(I).Item("Sp D") > 1 Then
-                type &= "Sp Def (+) "
+                entry &= "Sp Def (+) "
             ElseIf tblPersonality.Rows(I).Item("Sp D") < 1 Then
-                type &= "Sp Def (-) "
+                entry &= "Sp Def (-) "
             End If
             If tblPersonality.Rows(I).Item("Spd") > 1 Then
-                type &= "Speed (+) "
+                entry &= "Speed (+) "
             ElseIf tblPersonality.Rows(I).Item("Spd") < 1 Then
-                type &= "Speed (-) "
+                entry &= "Speed (-) "
             End If
-            If type = "" Then
-                type &= "No Change "
+            If entry = "" Then
+                entry &= "No Change "
             End If
-            type &= "-> " & tblPersonality.Rows(I).Item("Trait")
-            cboPersonality.Items.Add(type)
+            entry &= "-> " & tblPersonality.Rows(I).Item("Trait")
+            cboPersonality.Items.Add(entry)
         Next
         cboPersonality.SelectedIndex = 0
     End Sub
@@ -167,13 +167,11 @@ Partial Public Class Plan
         cboAbility.SelectedIndex = 0
     End Sub
     Private Sub FillPictures()
-        ' This local num hides the form field num, which still holds the edit row or preselected
-        ' index.
-        Dim num As Integer = GetPokemonNo(lstPokemon.SelectedItem)
+        Dim pokeNo As Integer = GetPokemonNo(lstPokemon.SelectedItem)
         Dim thePic As Image
         ' Numbers above 386 have no image of their own and show the 202 image instead.
-        If num <= 386 Then
-            thePic = New Bitmap("Pics/RS/" & num & ".gif")
+        If pokeNo <= 386 Then
+            thePic = New Bitmap("Pics/RS/" & pokeNo & ".gif")
         Else
             thePic = New Bitmap("Pics/RS/202.gif")
         End If
@@ -181,19 +179,19 @@ Partial Public Class Plan
         PictureBox3.Image = thePic
         ' If the FR/LG file cannot be loaded, the R/S image set just above stays in the box.
         Try
-            thePic = New Bitmap("Pics/FRLG/" & num & ".png")
+            thePic = New Bitmap("Pics/FRLG/" & pokeNo & ".png")
             PictureBox3.Image = thePic
         Catch ex As Exception
         End Try
-        If num <= 386 Then
-            thePic = New Bitmap("Pics/RSShiny/" & num & ".gif")
+        If pokeNo <= 386 Then
+            thePic = New Bitmap("Pics/RSShiny/" & pokeNo & ".gif")
         Else
             thePic = New Bitmap("Pics/RSShiny/202.gif")
         End If
         PictureBox2.Image = thePic
         PictureBox4.Image = thePic
         Try
-            thePic = New Bitmap("Pics/FRLGShiny/" & num & ".png")
+            thePic = New Bitmap("Pics/FRLGShiny/" & pokeNo & ".png")
             PictureBox4.Image = thePic
         Catch ex As Exception
         End Try
@@ -205,10 +203,7 @@ Partial Public Class Plan
 
     Private Sub cboPersonality_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboPersonality.SelectedIndexChanged
         Dim index As Integer
-        Dim p As String
-        Dim type As String = ""
-        p = GetPersonality()
-        index = GetRow(tblPersonality, "Trait", p)
+        index = GetRow(tblPersonality, "Trait", GetPersonality())
         txtPersonality.Text = "Likes: " & tblPersonality.Rows(index).Item("Likes") & vbNewLine & "Dislikes: " & tblPersonality.Rows(index).Item("Dislikes")
     End Sub
     Private Function GetPersonality() As String
@@ -292,23 +287,21 @@ Partial Public Class Plan
     Private Sub cmdFindChain_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdFindChain.Click
         Dim theChain As FindChain = New FindChain()
         theChain.SetPokemonNo = lstPokemon.SelectedIndex
-        ' This local list hides the form-level moveList, so building the chain list leaves the
-        ' dialog results untouched.
-        Dim moveList As New ArrayList()
+        Dim chainMoves As New ArrayList()
         If cbMove1.Checked Then
             ' Trim removes stars from both ends, so "Move*" is passed as "Move".
-            moveList.Add(txtMove1.Text.Trim("*"))
+            chainMoves.Add(txtMove1.Text.Trim("*"))
         End If
         If cbMove2.Checked Then
-            moveList.Add(txtMove2.Text.Trim("*"))
+            chainMoves.Add(txtMove2.Text.Trim("*"))
         End If
         If cbMove3.Checked Then
-            moveList.Add(txtMove3.Text.Trim("*"))
+            chainMoves.Add(txtMove3.Text.Trim("*"))
         End If
         If cbMove4.Checked Then
-            moveList.Add(txtMove4.Text.Trim("*"))
+            chainMoves.Add(txtMove4.Text.Trim("*"))
         End If
-        theChain.PassData = moveList
+        theChain.PassData = chainMoves
         mainForm.NewForm(theChain)
     End Sub
 
@@ -382,8 +375,7 @@ Partial Public Class Plan
             If Not moveList Is Nothing Then
                 If moveList.Count > 0 Then
                     Dim data As New ArrayList
-                    Dim names As New ArrayList
-                    names = GetSplitData("Move1,Move2,Move3,Move4,Comments,Ability,Personality,HoldItem")
+                    Dim names As ArrayList = GetSplitData("Move1,Move2,Move3,Move4,Comments,Ability,Personality,HoldItem")
                     data.Add(SqlText(txtMove1.Text))
                     data.Add(SqlText(txtMove2.Text))
                     data.Add(SqlText(txtMove3.Text))

@@ -87,18 +87,18 @@ Public Class SelectMoves
     ''' 0, since SelectedItem is used unguarded.
     ''' </summary>
     Private Sub UpdateListData(ByRef list As ListBox, ByRef list2 As ListBox)
-        Dim row1, row, j, i As Integer
+        Dim moveRow, row, j, i As Integer
         ' Clears the highlight in the other list. Its SelectedIndexChanged handler ignores index
         ' -1, so this does not re-enter.
         list2.SelectedIndex = -1
 
         ' Strips the suffix marks so the bare name matches the Move column of tblMoves. For
         ' example, "Counter***" becomes "Counter".
-        row1 = GetRow(tblMoves, "Move", list.SelectedItem.Trim("*").Trim("!").Trim("#"))
+        moveRow = GetRow(tblMoves, "Move", list.SelectedItem.Trim("*").Trim("!").Trim("#"))
         Me.lvBasicData.Items.Clear()
-        LoadListViewData(Me.lvBasicData, tblMoves, ("Move,Type,AP,Acc,PP,ContestType,Jam,Appeal"), row1, row1)
-        Me.txtDesc.Text = tblMoves.Rows(row1).Item("Info")
-        Me.txtContestDesc.Text = tblMoves.Rows(row1).Item("ContestInfo")
+        LoadListViewData(Me.lvBasicData, tblMoves, ("Move,Type,AP,Acc,PP,ContestType,Jam,Appeal"), moveRow, moveRow)
+        Me.txtDesc.Text = tblMoves.Rows(moveRow).Item("Info")
+        Me.txtContestDesc.Text = tblMoves.Rows(moveRow).Item("ContestInfo")
 
         ' Matched against the full display text, so only FR/LG tutor entries, ending in "***", get
         ' a location appended.
