@@ -136,7 +136,6 @@ Module AccessDatabase
         'does an insert into the access database with those values
 
         Dim i As Integer
-        Dim cols As String = ""
 
 
         'Build command string based on cols in, and params
@@ -172,7 +171,6 @@ Module AccessDatabase
         'cols and vals MUST be in the same order
 
         Dim i As Integer
-        Dim cond As String = ""
 
         'Build command string based on cols in, and params
         cmdString = "Update " & table & " Set "
@@ -220,8 +218,6 @@ Module AccessDatabase
     Friend Sub DeleteData(ByVal table As String, ByVal where As String)
         'Function takes table name and a where clause, and does a DELETE command 
         'on the access database
-
-        Dim cond As String = ""
 
         'Build command string based on the table and where clause
         cmdString = "Delete from " & table & " " & where

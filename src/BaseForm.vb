@@ -129,24 +129,24 @@ Public Class BaseForm
         ' Rows are inserted only when the window really holds a control of this kind. For text
         ' boxes, the ReadOnly state must also match disabled.
         If results.Rows.Count = 0 Then
-            Dim yes As Boolean = False
+            Dim hasControl As Boolean = False
             Dim j As Integer
             For j = 0 To Me.Controls.Count - 1
                 If TypeOf cntl Is ListView AndAlso TypeOf Me.Controls.Item(j) Is ListView Then
-                    yes = True
+                    hasControl = True
                 ElseIf TypeOf cntl Is ListBox AndAlso TypeOf Me.Controls.Item(j) Is ListBox Then
-                    yes = True
+                    hasControl = True
                 ElseIf TypeOf cntl Is Button AndAlso TypeOf Me.Controls.Item(j) Is Button Then
-                    yes = True
+                    hasControl = True
                 ElseIf TypeOf cntl Is TextBox AndAlso _
                     TypeOf Me.Controls.Item(j) Is TextBox AndAlso _
                     CType(Me.Controls.Item(j), TextBox).ReadOnly = disabled Then
-                    yes = True
+                    hasControl = True
                 End If
-                If yes = True Then Exit For
+                If hasControl = True Then Exit For
             Next
 
-            If yes = True Then
+            If hasControl = True Then
                 Dim list1 As New ArrayList
                 list1.Add("'" & SqlText(formText) & "'")
                 list1.Add(fcR)
@@ -173,7 +173,6 @@ Public Class BaseForm
         Dim bc As Color
         Dim fc As Color
         Dim i As Integer
-        Dim leave As Boolean = False
         ' tblColors is ordered by Form, then Ground, so "Back" comes before "Fore". The back
         ' colour is therefore set before Exit For leaves on the fore row.
         For i = 0 To tblColors.Rows.Count - 1
@@ -209,7 +208,7 @@ Public Class BaseForm
         Me.ForeColor = fc
         Me.BackColor = bc
     End Sub
-    Private Sub CheckFor(ByVal cntl As Control, ByVal Text As String, _
+    Private Sub CheckFor(ByVal cntl As Control, ByVal formText As String, _
         ByVal disabled As Boolean)
         Dim bc As Color
         Dim fc As Color
@@ -224,7 +223,7 @@ Public Class BaseForm
 
         ' The Order By Form, Ground puts the Back row before the Fore row, as in SetColor.
         Dim results As DataTable = SelectData("Color", list, "Where Form = '" & _
-            SqlText(Text) & "' Order By Form, Ground")
+            SqlText(formText) & "' Order By Form, Ground")
         If results.Rows.Count > 0 Then
             Dim i As Integer
             For i = 0 To tblColors.Rows.Count - 1
@@ -269,7 +268,7 @@ Public Class BaseForm
 
     End Sub
 
-    Friend Sub SaveControlColor(ByVal cntl As Control, ByVal text As String, _
+    Friend Sub SaveControlColor(ByVal cntl As Control, ByVal formText As String, _
         ByVal disabled As Boolean)
         SetPath = thePath3
         'Change the cmd button color in the current form and reload it 
@@ -301,7 +300,7 @@ Public Class BaseForm
         Next
         Dim list2 As New ArrayList
         Dim list3 As New ArrayList
-        Dim where As String = "Where Form = '" & SqlText(text) & "' and Ground = 'Fore'"
+        Dim where As String = "Where Form = '" & SqlText(formText) & "' and Ground = 'Fore'"
         list2.Add("Red")
         list2.Add("Green")
         list2.Add("Blue")
@@ -312,7 +311,7 @@ Public Class BaseForm
 
         list2.Clear()
         list3.Clear()
-        where = "Where Form = '" & SqlText(text) & "' and Ground = 'Back'"
+        where = "Where Form = '" & SqlText(formText) & "' and Ground = 'Back'"
         list2.Add("Red")
         list2.Add("Green")
         list2.Add("Blue")
@@ -432,7 +431,7 @@ Public Class BaseForm
         Dim aryList As New ArrayList
         ' Each comma-separated entry is trimmed, so "Move, Power" gives "Move" and "Power". An
         ' empty string gives a single empty entry.
-        Dim myArray() As String = cols.Split(CType(",", Char))
+        Dim myArray() As String = cols.Split(","c)
         Dim j As Integer
         For j = 0 To myArray.Length - 1
             aryList.Add(myArray(j).Trim)
@@ -464,7 +463,7 @@ Public Class BaseForm
         ByVal start As Integer, ByVal finish As Integer) As Integer
         Dim j As Integer
         Dim i As Integer
-        Dim num As Integer = 0
+        Dim addedCount As Integer = 0
         Dim aryList As ArrayList = GetSplitData(cols)
 
         'Load the data 
@@ -476,16 +475,16 @@ Public Class BaseForm
                 lvItem.SubItems.Add(data.Rows(i).Item(aryList.Item(j)).ToString)
             Next
             list.Items.Add(lvItem)
-            num += 1
+            addedCount += 1
         Next
-        Return num
+        Return addedCount
     End Function
     Friend Function LoadListViewData(ByRef list As ListView, _
         ByRef data As DataTable, ByVal cols As String, _
         ByVal aryList As ArrayList) As Integer
         Dim j As Integer
         Dim i As Integer
-        Dim num As Integer = 0
+        Dim addedCount As Integer = 0
         Dim aryCols As ArrayList = GetSplitData(cols)
 
         'Load the data 
@@ -496,9 +495,9 @@ Public Class BaseForm
                 lvItem.SubItems.Add(data.Rows(CInt(aryList.Item(i))).Item(aryCols.Item(j)).ToString)
             Next
             list.Items.Add(lvItem)
-            num += 1
+            addedCount += 1
         Next
-        Return num
+        Return addedCount
     End Function
 
     Friend Function GetEVValue(ByRef [text] As String) As Integer
@@ -576,7 +575,7 @@ Public Class BaseForm
     Friend Sub SetAbility(ByVal poke As Integer, ByRef result As SortedList)
         ' poke is a row index into tblPokemon, not the No column. Abilities are separated by "/",
         ' for example "Levitate/Thick Fat".
-        Dim abilityArray() As String = CStr(tblPokemon.Rows(poke).Item("Ability")).Split(CType("/", Char))
+        Dim abilityArray() As String = CStr(tblPokemon.Rows(poke).Item("Ability")).Split("/"c)
         Dim i As Integer
         Dim j As Integer
         For i = 0 To abilityArray.Length - 1

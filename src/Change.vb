@@ -41,8 +41,8 @@ Partial Public Class Change
                 rbOther.Checked = True
                 ' Only the last path segment is shown in the list, so the stored full path is
                 ' matched on its file name.
-                Dim music1 As Array = Split(tblMisc.Rows(0).Item("Value"), "\")
-                lstMusic.SelectedItem = music1(music1.Length - 1)
+                Dim pathParts As Array = Split(tblMisc.Rows(0).Item("Value"), "\")
+                lstMusic.SelectedItem = pathParts(pathParts.Length - 1)
 
 
         End Select
@@ -78,8 +78,8 @@ Partial Public Class Change
                 For i As Integer = 0 To tblFile.Rows.Count - 1
                     ' The list shows file names only, so the stored path with that file name is
                     ' played.
-                    Dim stupid As Array = Split(tblFile.Rows(i).Item("File"), "\")
-                    If stupid(stupid.Length - 1) = lstMusic.SelectedItem Then
+                    Dim pathParts As Array = Split(tblFile.Rows(i).Item("File"), "\")
+                    If pathParts(pathParts.Length - 1) = lstMusic.SelectedItem Then
                         MusicURL = tblFile.Rows(i).Item("File")
                         Exit For
                     End If
@@ -121,19 +121,19 @@ Partial Public Class Change
             Environment.CurrentDirectory = path
             Dim music As Array = openFile.FileNames
             For i = 0 To music.Length - 1
-                Dim stupid As Array = Split(music(i), "\")
+                Dim pathParts As Array = Split(music(i), "\")
                 ' Duplicates are judged by file name alone, so a file with the same name from
                 ' another folder is skipped.
-                If lstMusic.Items.Contains(stupid(stupid.Length - 1)) = False Then
+                If lstMusic.Items.Contains(pathParts(pathParts.Length - 1)) = False Then
                     Dim vars As New ArrayList
-                    Dim uhOh As String = ""
+                    Dim escapedPath As String = ""
                     For k As Integer = 0 To music(i).length - 1
-                        uhOh += music(i).Chars(k)
+                        escapedPath += music(i).Chars(k)
                         If music(i).Chars(k) = "'" Then
-                            uhOh += "'"
+                            escapedPath += "'"
                         End If
                     Next k
-                    vars.Add("'" & uhOh & "'")
+                    vars.Add("'" & escapedPath & "'")
                     SetPath = thePath3
                     InsertData("File", vars)
                 End If
@@ -147,8 +147,8 @@ Partial Public Class Change
     Private Sub ReloadList()
         lstMusic.Items.Clear()
         For i = 0 To tblFile.Rows.Count - 1
-            Dim stupid As Array = Split(tblFile.Rows(i).Item("File"), "\")
-            lstMusic.Items.Add(stupid(stupid.Length - 1))
+            Dim pathParts As Array = Split(tblFile.Rows(i).Item("File"), "\")
+            lstMusic.Items.Add(pathParts(pathParts.Length - 1))
         Next
         lblCount.Text = CStr(lstMusic.Items.Count) & " Files"
     End Sub
@@ -159,8 +159,8 @@ Partial Public Class Change
             For i = 0 To lstMusic.SelectedItems.Count - 1
                 ' Removes the stored path whose file name is the one shown.
                 For Each row As DataRow In tblFile.Rows
-                    Dim stupid As Array = Split(row.Item("File"), "\")
-                    If stupid(stupid.Length - 1) = CStr(lstMusic.SelectedItems(i)) Then DeleteData("File", "Where [File] = '" & Replace(row.Item("File"), "'", "''") & "'")
+                    Dim pathParts As Array = Split(row.Item("File"), "\")
+                    If pathParts(pathParts.Length - 1) = CStr(lstMusic.SelectedItems(i)) Then DeleteData("File", "Where [File] = '" & Replace(row.Item("File"), "'", "''") & "'")
                 Next
             Next i
         End If

@@ -32,26 +32,26 @@ Public Class Save
         passArray.Add(txtPoke.Text)
         passArray.Add(cboType.SelectedItem)
         Dim x As Integer
-        Dim y As String = ""
-        Dim Z As String = ""
+        Dim escapedName As String = ""
+        Dim escapedComments As String = ""
         ' Each apostrophe becomes a backtick, so "Ash's" is passed on as "Ash`s"; the comments get
         ' the same treatment below.
         For x = 0 To txtNamed.Text.Length - 1
             If txtNamed.Text.Chars(x) = "'" Then
-                y = y + "`"
+                escapedName = escapedName + "`"
             Else
-                y = y + txtNamed.Text.Chars(x)
+                escapedName = escapedName + txtNamed.Text.Chars(x)
             End If
         Next
-        passArray.Add(y)
+        passArray.Add(escapedName)
         For x = 0 To txtComments.Text.Length - 1
             If txtComments.Text.Chars(x) = "'" Then
-                Z = Z + "`"
+                escapedComments = escapedComments + "`"
             Else
-                Z = Z + txtComments.Text.Chars(x)
+                escapedComments = escapedComments + txtComments.Text.Chars(x)
             End If
         Next
-        passArray.Add(Z)
+        passArray.Add(escapedComments)
         Main.GetCurrentForm().PassData = passArray
         Me.Close()
     End Sub

@@ -185,9 +185,9 @@ Partial Public Class TakeIt
         ' Shuffles by moving a random remaining choice into the question until none are left, so
         ' the answer's position varies.
         While Choices.Count <> 0
-            Dim choiceCount As Integer = GetRandom(0, Choices.Count - 1)
-            currentQuestion.AddChoice(Choices(choiceCount))
-            Choices.RemoveAt(choiceCount)
+            Dim choiceIndex As Integer = GetRandom(0, Choices.Count - 1)
+            currentQuestion.AddChoice(Choices(choiceIndex))
+            Choices.RemoveAt(choiceIndex)
         End While
     End Sub
     Private Sub Display4()
@@ -240,9 +240,9 @@ Partial Public Class TakeIt
         End While
 
         While Choices.Count <> 0
-            Dim choiceCount As Integer = GetRandom(0, Choices.Count - 1)
-            currentQuestion.AddChoice(Choices(choiceCount))
-            Choices.RemoveAt(choiceCount)
+            Dim choiceIndex As Integer = GetRandom(0, Choices.Count - 1)
+            currentQuestion.AddChoice(Choices(choiceIndex))
+            Choices.RemoveAt(choiceIndex)
         End While
     End Sub
     Private Sub Display3()
@@ -289,9 +289,9 @@ Partial Public Class TakeIt
         Next
 
         While Choices.Count <> 0
-            Dim choiceCount As Integer = GetRandom(0, Choices.Count - 1)
-            currentQuestion.AddChoice(Choices(choiceCount))
-            Choices.RemoveAt(choiceCount)
+            Dim choiceIndex As Integer = GetRandom(0, Choices.Count - 1)
+            currentQuestion.AddChoice(Choices(choiceIndex))
+            Choices.RemoveAt(choiceIndex)
         End While
     End Sub
     Private Sub Display2()
@@ -324,9 +324,9 @@ Partial Public Class TakeIt
         End While
 
         While Choices.Count <> 0
-            Dim choiceCount As Integer = GetRandom(0, Choices.Count - 1)
-            currentQuestion.AddChoice(Choices(choiceCount))
-            Choices.RemoveAt(choiceCount)
+            Dim choiceIndex As Integer = GetRandom(0, Choices.Count - 1)
+            currentQuestion.AddChoice(Choices(choiceIndex))
+            Choices.RemoveAt(choiceIndex)
         End While
 
     End Sub
@@ -415,9 +415,9 @@ Partial Public Class TakeIt
         Next
 
         While Choices.Count <> 0
-            Dim choiceCount As Integer = GetRandom(0, Choices.Count - 1)
-            currentQuestion.AddChoice(Choices(choiceCount))
-            Choices.RemoveAt(choiceCount)
+            Dim choiceIndex As Integer = GetRandom(0, Choices.Count - 1)
+            currentQuestion.AddChoice(Choices(choiceIndex))
+            Choices.RemoveAt(choiceIndex)
         End While
 
     End Sub
