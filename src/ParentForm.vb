@@ -313,7 +313,7 @@ Public Class ParentForm
     Private Sub miCatchRate_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles miCatchRate.Click
         NewForm(New CatchRate)
     End Sub
-    Private Sub MenuItem1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles miExperience.Click
+    Private Sub miExperience_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles miExperience.Click
         NewForm(New Experience)
     End Sub
     Private Sub miTrackEV_Click(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -612,7 +612,7 @@ Public Class ParentForm
         NewForm(New Change)
     End Sub
 
-    Private Sub MenuItem1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem1.Click
+    Private Sub MenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem1.Click
         NewForm(New Ability)
     End Sub
 
