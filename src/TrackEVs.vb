@@ -186,14 +186,8 @@ Public Class TrackEVs
 
     Private Sub txtEVHP_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtEVSpD.TextChanged, txtEVHP.TextChanged, txtEVDef.TextChanged, txtEVAtt.TextChanged, txtEVSpA.TextChanged, txtEVSpeed.TextChanged
         Me.cmdSet.Enabled = True
-        Dim hp, att, def, spd, spa, spd2, EVSum, index As Integer
-        hp = Me.GetEVValue(Me.txtEVHP.Text)
-        att = Me.GetEVValue(Me.txtEVAtt.Text)
-        def = Me.GetEVValue(Me.txtEVDef.Text)
-        spd = Me.GetEVValue(Me.txtEVSpeed.Text)
-        spa = Me.GetEVValue(Me.txtEVSpA.Text)
-        spd2 = Me.GetEVValue(Me.txtEVSpD.Text)
-        EVSum = hp + att + def + spd + spa + spd2
+        Dim EVSum, index As Integer
+        EVSum = GetAllEVs()
 
 
         ' Over 510 only disables Set. The values stay as typed.
